@@ -1,0 +1,49 @@
+Partial Class frmEvaluationDetails
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ShiftGraph1 As Infringements.ShiftGraph
+    Friend WithEvents ChartGraph1 As Infringements.ChartGraph
+    Friend WithEvents gpbDrivers As System.Windows.Forms.GroupBox
+    Friend WithEvents lstDrivers As System.Windows.Forms.ListView
+    Friend WithEvents colDriversName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colDriversSite As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colDriversNumberOfInfringements As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gpbHighlightInfringements As System.Windows.Forms.GroupBox
+    Friend WithEvents chkHighlightSecurityBreak As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHighlightDailyDriving As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHighlightDailyRest As System.Windows.Forms.CheckBox
+    Friend WithEvents gpbShifts As System.Windows.Forms.GroupBox
+    Friend WithEvents lblChart As System.Windows.Forms.Label
+    Friend WithEvents udChart As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabActivitiesShifts As System.Windows.Forms.TabControl
+    Friend WithEvents tabShifts As System.Windows.Forms.TabPage
+    Friend WithEvents lstActivities As System.Windows.Forms.ListView
+    Friend WithEvents colActivitiesNumber As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesStartDate As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesStartTime As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesEndTime As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesDuration As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesInfringements As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lblShift As System.Windows.Forms.Label
+    Friend WithEvents udShift As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabActivities As System.Windows.Forms.TabPage
+    Friend WithEvents lstActivitiesAll As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colActivitiesParts As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tabShiftsTotal As System.Windows.Forms.TabPage
+    Friend WithEvents lstShiftsTotal As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader14 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmEvaluationDetails
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader17 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader18 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader19 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents tabKmCheck As System.Windows.Forms.TabPage
+    Friend WithEvents lstKmCheck As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader11 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader22 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader23 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader24 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader31 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader32 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents tabFreeDays As System.Windows.Forms.TabPage
+    Friend WithEvents lstFreeDays As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader26 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader35 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader27 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader25 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader29 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader30 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader34 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblLegendDriving As System.Windows.Forms.Label
+    Friend WithEvents lblLegendActive As System.Windows.Forms.Label
+    Friend WithEvents lblLegendPassive As System.Windows.Forms.Label
+    Friend WithEvents lblLegendBreak As System.Windows.Forms.Label
+    Friend WithEvents lblLegendUnknown As System.Windows.Forms.Label
+    Friend WithEvents cmbShiftsFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents btnLegislation As System.Windows.Forms.Button
+    Friend WithEvents tabSpeedChart As System.Windows.Forms.TabPage
+    Friend WithEvents chkHighlightOverspeed As System.Windows.Forms.CheckBox
+    Friend WithEvents panelChartSpeed As System.Windows.Forms.Panel
+    Friend WithEvents lblChartSpeedSize As System.Windows.Forms.Label
+    Friend WithEvents lblChartSpeedPercent As System.Windows.Forms.Label
+    Friend WithEvents udChartSpeedSize As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chartSpeed As NPlot.Windows.PlotSurface2D
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmInfringements
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmInfringementsTDCS
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnProtocols As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblAssignDriversCompanies As System.Windows.Forms.Label
+    Friend WithEvents cmbAssignDriversCompanies As System.Windows.Forms.ComboBox
+    Friend WithEvents btnAssignDrivers As System.Windows.Forms.Button
+    Friend WithEvents lblAssignVehiclesCompanies As System.Windows.Forms.Label
+    Friend WithEvents cmbAssignVehiclesCompanies As System.Windows.Forms.ComboBox
+    Friend WithEvents btnAssignVehicles As System.Windows.Forms.Button
+    Friend WithEvents chkImmediateSpeed As System.Windows.Forms.CheckBox
+    Friend WithEvents optImmediateSpeedHours As System.Windows.Forms.RadioButton
+    Friend WithEvents optImmediateSpeedMinutes As System.Windows.Forms.RadioButton
+    Friend WithEvents udImmediateSpeedTime As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents udImmediateSpeed As System.Windows.Forms.NumericUpDown
+    Friend WithEvents gpbSpeed As System.Windows.Forms.GroupBox
+    Friend WithEvents tabQuickEvaluation As System.Windows.Forms.TabPage
+    Friend WithEvents chkDefaultSettings As System.Windows.Forms.CheckBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents cmbEvaluatedByQuick As System.Windows.Forms.ComboBox
+    Friend WithEvents btnCreateReportsQuick As System.Windows.Forms.Button
+    Friend WithEvents lstVehiclesQuick As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader49 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lstDriversQuick As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader50 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cmbAssignDriversCompaniesQuick As System.Windows.Forms.ComboBox
+    Friend WithEvents btnWizard As System.Windows.Forms.Button
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents MenuStrip8 As System.Windows.Forms.MenuStrip
+    Friend WithEvents btnQuickEvaluationSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnQuickEvaluationSelectNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkImmediateSpeedQuick As System.Windows.Forms.CheckBox
+    Friend WithEvents optImmediateSpeedHoursQuick As System.Windows.Forms.RadioButton
+    Friend WithEvents udImmediateSpeedQuick As System.Windows.Forms.NumericUpDown
+    Friend WithEvents optImmediateSpeedMinutesQuick As System.Windows.Forms.RadioButton
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents udImmediateSpeedTimeQuick As System.Windows.Forms.NumericUpDown
+    Friend WithEvents gpbDetailSpeed As System.Windows.Forms.GroupBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents dtpDetailSpeedTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents dtpDetailSpeedFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+End Class

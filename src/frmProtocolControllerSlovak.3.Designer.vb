@@ -1,0 +1,54 @@
+Partial Class frmProtocolControllerSlovak
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkCudzia As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVlastna As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents udPorusenie7 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblPorusenie7Popis As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie3 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents udPocetKruzkov As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents chkBlok As System.Windows.Forms.CheckBox
+    Friend WithEvents udPokuta As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtBlok As System.Windows.Forms.TextBox
+    Friend WithEvents txtStanoviskoVodica As System.Windows.Forms.TextBox
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents txtStanoviskoPolicajta As System.Windows.Forms.TextBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents btnUlozit As System.Windows.Forms.Button
+    Friend WithEvents btnTlacit As System.Windows.Forms.Button
+    Friend WithEvents txtPoznamky As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents dtpCasPrace As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents btnReports As System.Windows.Forms.Button
+    Friend WithEvents udPorusenie2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents chkAnalogovyTachograf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDigitalnyTachograf As System.Windows.Forms.CheckBox
+    Friend WithEvents chkJazdaAETR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkJazdaEU As System.Windows.Forms.CheckBox
+    Friend WithEvents udPorusenie8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie11 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie10 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie9 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents udPorusenie12 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents lblDruhaMena As System.Windows.Forms.Label
+    Friend WithEvents optEUR As System.Windows.Forms.RadioButton
+End Class
