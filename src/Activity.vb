@@ -6,6 +6,9 @@ Public Class Activity
         Passive = 3 'Διαθεσιμότητα (Αναμονή/Standby)
         Rest = 4 'Ανάπαυση
         Finish = 5
+        Work = Active
+        Availability = Passive
+        DailyRest = Rest
     End Enum
     Public Enum ActivityPartType
         SecurityBreak = 1

@@ -133,7 +133,7 @@ Public Class ChartGraph
         lblLocationStart.Text = DrawChart.StartLocation
         lblLocationFinal.Text = DrawChart.FinalLocation
         lblStartDate.Text = DrawChart.StartDate.ToShortDateString
-        lblEndDate.Text = DrawChart(True).ToShortDateString
+        lblEndDate.Text = DrawChart.EndDate(True).ToShortDateString
         lblVehicle.Text = DrawChart.Vehicle
         lblOdoStart.Text = DrawChart.StartOdo
         lblOdoFinal.Text = DrawChart.FinalOdo

@@ -85,19 +85,19 @@ Partial Public Class Driver
         ' Collection is 1-based, hence 1 To Count.
         For a As Integer = 1 To Shifts.Count
             Select Case stt
-                Case ShiftsTotalType.Work
-                    total += Shifts(a).Work
-                Case ShiftsTotalType.Available
-                    total += Shifts(a).Available
-                Case ShiftsTotalType.Night
-                    total += Shifts(a).Night
-                Case ShiftsTotalType.Duty
-                    total += Shifts(a).Duty
-                Case ShiftsTotalType.Total
-                    ' Only the Total category uses the activity type filter.
-                    total += Shifts(a).Total(at)
-                Case ShiftsTotalType.Drive
-                    total += Shifts(a).Drive
+                Case ShiftsTotalType.Worktime
+                    total += Shifts(a).WorkTime
+                Case ShiftsTotalType.DurationDay
+                    total += Shifts(a).DurationDay
+                Case ShiftsTotalType.DurationNight
+                    total += Shifts(a).DurationNight
+                Case ShiftsTotalType.Duration
+                    total += Shifts(a).Duration
+                Case ShiftsTotalType.ActivitiesDuration
+                    ' Only the ActivitiesDuration category uses the activity type filter.
+                    total += Shifts(a).ActivitiesDuration(at)
+                Case ShiftsTotalType.Distance
+                    total += Shifts(a).Distance
             End Select
         Next
         Return total

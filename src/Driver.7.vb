@@ -20,6 +20,18 @@ Partial Public Class Driver
         OtherActivity = 4
         Available = 5
     End Enum
+    ''' <summary>
+    ''' Articles of the annexes of the Slovak controllers' protocol, as infringement types (indexes
+    ''' of the rules in lstInfringements).
+    ''' </summary>
+    Public Enum RegulationInfringements As Integer
+        Annex1Art9 = 1
+        Annex1Art10 = 2
+        Annex1Art11 = 3
+        Annex1Art13 = 5
+        Annex1Art14 = 8
+        Annex3Art13Sec3 = 13
+    End Enum
     Public Structure DetailSpeed
         Dim SpeedDate As Date
         Dim SpeedHour As Integer

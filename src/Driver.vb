@@ -14,6 +14,7 @@ Partial Public Class Driver
     Public DrivingLicence As String = ""
     Public InCompanyFrom As Date = DateSerial(1900, 1, 1)
     Public UndertakingPlace As String = GetSetting("INFRINGEMENTS", "UNDERTAKING", "PLACE", "")
+    Private Const ClassName As String = "Driver"
     Public UndertakingDate As Date = Today
     Public Site As Site
     Public SetDailyRest As Boolean = False

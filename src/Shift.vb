@@ -3,6 +3,8 @@ Public Class Shift
     Public Enum LegislationType As Integer
         Regulations = 0
         AETR = 1
+        ORD = 2
+        ORDDerivation = 3
     End Enum
 
     Public Sub New()

@@ -250,15 +250,15 @@ Public Class frmArchive
         ' Determine whether the column is the same as the last column clicked.
         If e.Column = lvwColumnSorter.SortColumn Then
             ' Reverse the current sort direction for this column.
-            If lvwColumnSorter.Order = SortOrder.Ascending Then
-                lvwColumnSorter.Order = SortOrder.Descending
+            If lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending Then
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Descending
             Else
-                lvwColumnSorter.Order = SortOrder.Ascending
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             End If
         Else
             ' Set the column number that is to be sorted; default to ascending.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = SortOrder.Ascending
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.

@@ -215,7 +215,7 @@ Public Class frmDailyRests
         Next
 
         rpt = New rptDailyRests
-        TranslateReport(rpt)
+        TranslateReport(rpt, "Daily Rests")
         rpt.SetDataSource(ds)
         frmRpt = New frmReport
         frmRpt.CrystalReportViewer1.ReportSource = rpt

@@ -48,7 +48,7 @@ Partial Public Class frmEvaluationDetails
 #Region "Drivers"
 #Region "General"
 #Region "Events"
-    Private Sub frmEvaluationDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmEvaluationDetails_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Column 1 holds the site name, so its header is blanked for a controller.
         If Controller = True Then Me.lstDrivers.Columns(1).Text = ""
 
@@ -116,15 +116,15 @@ Partial Public Class frmEvaluationDetails
         ' Determine whether the column is the same as the last column clicked.
         If e.Column = Me.lvwColumnSorter.SortColumn Then
             ' Reverse the current sort direction for this column.
-            If Me.lvwColumnSorter.Order = SortOrder.Ascending Then
-                Me.lvwColumnSorter.Order = SortOrder.Descending
+            If Me.lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending Then
+                Me.lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Descending
             Else
-                Me.lvwColumnSorter.Order = SortOrder.Ascending
+                Me.lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             End If
         Else
             ' Set the column number that is to be sorted; default to ascending.
             Me.lvwColumnSorter.SortColumn = e.Column
-            Me.lvwColumnSorter.Order = SortOrder.Ascending
+            Me.lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.

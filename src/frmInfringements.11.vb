@@ -126,15 +126,15 @@ Partial Public Class frmInfringements
         ' column starts at None.
         If e.Column = lvwColumnSorter.SortColumn Then
             ' Reverse the current sort direction for this column.
-            If (lvwColumnSorter.Order = SortOrder.None) Then
-                lvwColumnSorter.Order = SortOrder.Ascending
+            If (lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None) Then
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = SortOrder.None
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = SortOrder.None
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
         End If
 
         ' Perform the sort with these new sort options.

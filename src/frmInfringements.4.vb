@@ -10,7 +10,7 @@ Partial Public Class frmInfringements
 
 #End Region
 
-    Private Sub frmInfringements_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmInfringements_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If DataSource = DataSourceType.TISOffice Then
             If Not IsNothing(cnDB) Then
                 If cnDB.State = ConnectionState.Open Then
@@ -27,18 +27,18 @@ Partial Public Class frmInfringements
         SaveSetting("Infringements", "Options", "TimeZoneUTC", chkUTC.Checked)
     End Sub
 
-    Private Sub frmInfringements_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs)
+    Private Sub frmInfringements_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles Me.GiveFeedback
 
     End Sub
 
-    Private Sub frmInfringements_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmInfringements_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Escape only sets the cancel flag. Nothing else happens on the key press.
         If e.KeyCode = Keys.Escape Then
             blnfWaitCancel = True
         End If
     End Sub
 
-    Private Sub frmInfringements_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmInfringements_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim blnLanguageExists As Boolean
         Dim I As Integer
         Dim iWindowHeight As Integer

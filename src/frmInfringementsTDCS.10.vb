@@ -186,7 +186,7 @@ Partial Public Class frmInfringementsTDCS
         ' least one item.
         cmbShiftsFilter.SelectedIndex = 0
     End Sub
-    Private Sub lstDriversEvaluation_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lstDriversEvaluation_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstDriversEvaluation.ColumnClick
         ' Determine whether the clicked column is already the one that is being sorted.
         If e.Column = lvwColumnSorter.SortColumn Then
             ' Reverse the current sort direction for this column.

@@ -3,7 +3,7 @@ Partial Public Class frmInfringementsTDCS
 
 #Region " Evaluation "
 
-  Private Sub lstDriversEvaluation_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub lstDriversEvaluation_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDriversEvaluation.SelectedIndexChanged
     ' changing drivers during evaluation
 
     udChart.Minimum = 0 : udChart.Maximum = 0 : lblChart.Text = Translate("-", "")

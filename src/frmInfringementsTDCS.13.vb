@@ -30,7 +30,7 @@ Partial Public Class frmInfringementsTDCS
         End If
     End Sub
 
-    Private Sub ShiftGraph1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShiftGraph1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShiftGraph1.Load
 
     End Sub
 
@@ -73,15 +73,15 @@ Partial Public Class frmInfringementsTDCS
         End If
     End Sub
 
-    Private Sub chkHighlightDailyDriving_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkHighlightDailyDriving_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHighlightDailyDriving.CheckedChanged
         HighlightInfringements()
     End Sub
 
-    Private Sub chkHighlightSecurityBreak_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkHighlightSecurityBreak_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHighlightSecurityBreak.CheckedChanged
         HighlightInfringements()
     End Sub
 
-    Private Sub chkHighlightDailyRest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkHighlightDailyRest_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHighlightDailyRest.CheckedChanged
         HighlightInfringements()
     End Sub
 
@@ -98,7 +98,7 @@ Partial Public Class frmInfringementsTDCS
         ChartGraph1.DisplayInfringementDailyRest = chkHighlightDailyRest.Checked
     End Sub
 
-    Private Sub chkShowHelp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkShowHelp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowHelp.CheckedChanged
         ' The setting is stored per user under sAppName, section "Settings", as the text of the
         ' Boolean.
         SaveSetting(sAppName, "Settings", "ShowHelp", chkShowHelp.Checked)

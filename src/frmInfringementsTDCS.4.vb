@@ -54,7 +54,7 @@ Partial Public Class frmInfringementsTDCS
 #End Region
 
 
-    Private Sub frmInfringementsTDCS_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmInfringementsTDCS_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Cursor = Cursors.WaitCursor
         tmrStatus.Enabled = True
         ' Sites are refilled on every activation, but only when AutoSaveReports is True. The
@@ -65,18 +65,18 @@ Partial Public Class frmInfringementsTDCS
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub frmInfringementsTDCS_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmInfringementsTDCS_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Deactivate
         tmrStatus.Enabled = False
     End Sub
 
-    Private Sub frmInfringementsTDCS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmInfringementsTDCS_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Selections saved on closing are restored by LoadSelectedItems during the next load.
         SaveSelectedItems()
 
     End Sub
 
-    Private Sub frmInfringementsTDCS_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmInfringementsTDCS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         Dim SPLIT_VERSION As String()
 

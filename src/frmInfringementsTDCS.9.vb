@@ -167,15 +167,15 @@ Partial Public Class frmInfringementsTDCS
         ' Determine if the clicked column is already the column that is being sorted.
         If (e.Column = lvwColumnSorter.SortColumn) Then
             ' Toggle the current sort order for this column.
-            If (lvwColumnSorter.Order = SortOrder.None) Then
-                lvwColumnSorter.Order = SortOrder.Ascending
+            If (lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None) Then
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = SortOrder.None
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = SortOrder.None
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
         End If
         ' Perform the sort with these new sort options.
         Me.lstDrivers.Sort()
@@ -194,15 +194,15 @@ Partial Public Class frmInfringementsTDCS
         ' Determine if the clicked column is already the column that is being sorted.
         If (e.Column = lvwColumnSorter.SortColumn) Then
             ' Toggle the current sort order for this column.
-            If (lvwColumnSorter.Order = SortOrder.None) Then
-                lvwColumnSorter.Order = SortOrder.Ascending
+            If (lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None) Then
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = SortOrder.None
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = SortOrder.None
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
         End If
         ' Perform the sort with these new sort options.
         Me.lstVehicles.Sort()

@@ -1947,4 +1947,44 @@ Partial Class frmInfringementsTDCS
         InitializeComponentPart2()
         InitializeComponentPart3()
     End Sub
+    Friend WithEvents ColumnHeader32 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader35 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader36 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader38 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader39 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader40 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader41 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader42 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader43 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader44 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader45 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader46 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader47 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader48 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnChartSpeedPrint As System.Windows.Forms.Button
+    Friend WithEvents chartSpeed As NPlot.Windows.PlotSurface2D
+    Friend WithEvents chkHighlightOverspeed As System.Windows.Forms.CheckBox
+    Friend WithEvents colDriversNumberOfInfringements As System.Windows.Forms.ColumnHeader
+    Friend WithEvents gpbDrivers As System.Windows.Forms.GroupBox
+    Friend WithEvents gpbHighlightInfringements As System.Windows.Forms.GroupBox
+    Friend WithEvents lblChartSpeed As System.Windows.Forms.Label
+    Friend WithEvents lblChartSpeedPercent As System.Windows.Forms.Label
+    Friend WithEvents lblChartSpeedSize As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lstFreeDays As System.Windows.Forms.ListView
+    Friend WithEvents lstKmCheck As System.Windows.Forms.ListView
+    Friend WithEvents panelChartSpeed As System.Windows.Forms.Panel
+    Friend WithEvents tabFreeDays As System.Windows.Forms.TabPage
+    Friend WithEvents udChartSpeedSize As System.Windows.Forms.NumericUpDown
 End Class

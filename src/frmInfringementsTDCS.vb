@@ -19,6 +19,8 @@ Partial Public Class frmInfringementsTDCS
     Dim dsReps As New dsReports
     Private intReportID As Integer = 0
     Private intDriverGroupID As Integer = 0
+    Dim datReportFrom As Date
+    Dim datReportTo As Date
 
     Private lvwColumnSorter As ListViewColumnSorter = New ListViewColumnSorter()
 

@@ -1,7 +1,7 @@
 Partial Class frmSettings
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         TranslateForm(Me, ToolTip1)
         ToolTip1.ToolTipTitle = Translate(ToolTip1.ToolTipTitle, "")

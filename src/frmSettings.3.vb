@@ -51,41 +51,41 @@ Partial Public Class frmSettings
     End Sub
 #End Region
 #Region "Warnings"
-    Private Sub udPoints1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub udPoints1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udPoints1.ValueChanged
         ' Keeps each threshold strictly above the one before it. For example, udPoints1 = 5 makes
         ' 6 the lowest value udPoints2 can take. If udPoints2 was below its new minimum,
         ' NumericUpDown raises it, which can push udPoints3 and udPoints4 up in turn.
         udPoints2.Minimum = udPoints1.Value + 1
     End Sub
-    Private Sub udPoints2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub udPoints2_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udPoints2.ValueChanged
         udPoints3.Minimum = udPoints2.Value + 1
     End Sub
-    Private Sub udPoints3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub udPoints3_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles udPoints3.ValueChanged
         udPoints4.Minimum = udPoints3.Value + 1
     End Sub
     ''' <summary>
     ''' Warnings are enabled in order: level 2 can be ticked only while level 1 is. Unticking a
     ''' level unticks the next one, whose own handler then unticks the level after it.
     ''' </summary>
-    Private Sub chkWarning1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkWarning1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWarning1.CheckedChanged
         udPoints1.Enabled = chkWarning1.Checked
         txtWarning1.Enabled = chkWarning1.Checked
         chkWarning2.Enabled = chkWarning1.Checked
         If chkWarning2.Enabled = False Then chkWarning2.Checked = False
     End Sub
-    Private Sub chkWarning2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkWarning2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWarning2.CheckedChanged
         udPoints2.Enabled = chkWarning2.Checked
         txtWarning2.Enabled = chkWarning2.Checked
         chkWarning3.Enabled = chkWarning2.Checked
         If chkWarning3.Enabled = False Then chkWarning3.Checked = False
     End Sub
-    Private Sub chkWarning3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkWarning3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWarning3.CheckedChanged
         udPoints3.Enabled = chkWarning3.Checked
         txtWarning3.Enabled = chkWarning3.Checked
         chkWarning4.Enabled = chkWarning3.Checked
         If chkWarning4.Enabled = False Then chkWarning4.Checked = False
     End Sub
-    Private Sub chkWarning4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkWarning4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkWarning4.CheckedChanged
         udPoints4.Enabled = chkWarning4.Checked
         txtWarning4.Enabled = chkWarning4.Checked
     End Sub

@@ -1,5 +1,18 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmSettings
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1740,4 +1753,36 @@ Partial Class frmSettings
         Me.ResumeLayout(False)
 
     End Sub
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents chkSettingsSecurityBreak2DriversFromPassive As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSettingsSecurityBreakFromActive As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSettingsSecurityBreakFromPassive As System.Windows.Forms.CheckBox
+    Friend WithEvents fraSettingsSecurityBreak As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl6DrivingDays54 As System.Windows.Forms.Label
+    Friend WithEvents lblSettingsDBLogin As System.Windows.Forms.Label
+    Friend WithEvents lblSettingsDBName As System.Windows.Forms.Label
+    Friend WithEvents lblSettingsDBPass As System.Windows.Forms.Label
+    Friend WithEvents lblSettingsInfringementsProtocolTextMax As System.Windows.Forms.Label
+    Friend WithEvents opt6DrivingDays54 As System.Windows.Forms.RadioButton
+    Friend WithEvents opt6DrivingDays56 As System.Windows.Forms.RadioButton
+    Friend WithEvents optSitesInfringements As System.Windows.Forms.RadioButton
+    Friend WithEvents optSitesTISOffice As System.Windows.Forms.RadioButton
+    Friend WithEvents tabDoubleMannedCrew As System.Windows.Forms.TabPage
+    Friend WithEvents tabSettingsFreeDaysText As System.Windows.Forms.TabPage
+    Friend WithEvents tabSettingsInfringementsProtocolText As System.Windows.Forms.TabPage
+    Friend WithEvents tabSettingsSecurityBreak As System.Windows.Forms.TabPage
+    Friend WithEvents tabSettingsSites As System.Windows.Forms.TabPage
+    Friend WithEvents tabSettingsVehiclesEvaluation As System.Windows.Forms.TabPage
+    Friend WithEvents tabSettingsWarningProtocol As System.Windows.Forms.TabPage
+    Friend WithEvents txtSettingsFreeDaysText As System.Windows.Forms.TextBox
+    Friend WithEvents txtSettingsInfringementsProtocolText As System.Windows.Forms.TextBox
+    Friend WithEvents txtSystemID As System.Windows.Forms.TextBox
+    Friend WithEvents txtWarningProtocolName As System.Windows.Forms.TextBox
+    Friend WithEvents udDoubleMannedFilter As System.Windows.Forms.NumericUpDown
+    Friend WithEvents udMinParking As System.Windows.Forms.NumericUpDown
 End Class

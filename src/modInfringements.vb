@@ -35,6 +35,7 @@ Module modInfringements
     Public dsDR As DataSet
     Public AppPath As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Infringements"
     Public MyComputerRegistry As New RegistreInak
+    Public InclusiveQuote As String = "'"
 
     Public blnSecurityBreakFromPassive, blnSecurityBreakFromActive, blnSecurityBreak2DriversFromPassive As Boolean
     Public Sub SaveSettingAllUsers(ByVal KeyName As String, ByVal ValueName As String, ByVal Value As Object)
