@@ -1,0 +1,27 @@
+#!/usr/bin/env bash
+# Builds the program, the SQL Server stand-in and the tests, and runs the tests under Mono and Xvfb.
+# The tests get their own home folder, registry and catalog, and a stand-in on port 14330.
+set -eu
+cd "$(dirname "$0")/.."
+dotnet build stubs/sqlserver/SqlServer.vbproj -nologo -v q
+dotnet build tests/Infringements.Tests.vbproj -nologo -v q
+
+runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452
+work=$(mktemp -d)
+export HOME=$work/home MONO_REGISTRY_PATH=$work/registry MONO_IOMAP=all
+mkdir -p "$HOME" "$MONO_REGISTRY_PATH"
+mono stubs/sqlserver/bin/Debug/net48/SqlServer.exe --port 14330 --data "$work/data" &
+server=$!
+trap 'kill $server 2>/dev/null; rm -rf "$work"' EXIT
+sleep 2
+
+status=0
+# The runner goes beside the tests, so that Application.StartupPath is the program's folder.
+cp "$runner"/xunit.* tests/bin/Debug/net48/
+xvfb-run -a mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Infringements.Tests.dll -parallel none -noshadow -xml "$work/results.xml" || status=$?
+python3 - "$work/results.xml" <<'PY'
+import sys, xml.etree.ElementTree as ET
+a = ET.parse(sys.argv[1]).getroot().find('assembly')
+print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {int(a.get('skipped'))} skipped")
+PY
+exit $status
