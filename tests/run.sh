@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds the program, the SQL Server stand-in and the tests, and runs the tests under Mono and Xvfb.
-# The tests get their own home folder, registry and catalog, and a stand-in on port 14330.
+# The tests get their own home folder, registry and catalog, and a stand-in on port $TEST_SQL_PORT (14330).
 set -eu
 cd "$(dirname "$0")/.."
 dotnet build stubs/sqlserver/SqlServer.vbproj -nologo -v q
@@ -10,7 +10,7 @@ runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools
 work=$(mktemp -d)
 export HOME=$work/home MONO_REGISTRY_PATH=$work/registry MONO_IOMAP=all
 mkdir -p "$HOME" "$MONO_REGISTRY_PATH"
-mono stubs/sqlserver/bin/Debug/net48/SqlServer.exe --port 14330 --data "$work/data" &
+mono stubs/sqlserver/bin/Debug/net48/SqlServer.exe --port "${TEST_SQL_PORT:-14330}" --data "$work/data" &
 server=$!
 trap 'kill $server 2>/dev/null; rm -rf "$work"' EXIT
 sleep 2
