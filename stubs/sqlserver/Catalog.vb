@@ -22,6 +22,7 @@ Public Class Column
     Public Kind As ColKind
     Public Scale As Integer   ' Numeric only
     Public Plp As Boolean     ' NVarChar: nvarchar(max), for values over 4000 characters
+    Public BaseTable, BaseColumn As String, IsKey, IsIdentity As Boolean ' browse mode (SqlCommandBuilder)
 End Class
 
 Public Class StatementResult
@@ -29,6 +30,16 @@ Public Class StatementResult
     Public Rows As New List(Of Object())
     Public Count As Long = -1           ' rows returned or affected; -1: no count
     Public CurCmd As Integer            ' DONE CurCmd: &HC1 select, &HC3 insert, &HC4 delete, &HC5 update
+End Class
+
+' Text columns are made COLLATE NOCASE; this replaces SQLite's own NOCASE (ASCII letters only) with
+' a case-insensitive, accent-sensitive compare of all letters, as SQL Server's default collation.
+<SqliteFunction(Name:="NOCASE", FuncType:=FunctionType.Collation)>
+Public Class NoCaseCollation
+    Inherits SqliteFunction
+    Public Overrides Function Compare(a As String, b As String) As Integer
+        Return String.Compare(a, b, CultureInfo.InvariantCulture, CompareOptions.IgnoreCase)
+    End Function
 End Class
 
 Public Class Catalog
@@ -40,6 +51,10 @@ Public Class Catalog
     Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
     Private Shared ReadOnly DateText As New Regex("^\d{4}-\d\d-\d\d( \d\d:\d\d(:\d\d(\.\d+)?)?)?$")
     Private ReadOnly Conn As SqliteConnection
+
+    Shared Sub New()
+        SqliteFunction.RegisterFunction(GetType(NoCaseCollation))
+    End Sub
 
     ''' <summary>Opens (or creates) the catalog; a new TDCS catalog is made from the schema script.</summary>
     Public Sub New(name As String)
@@ -86,7 +101,7 @@ Public Class Catalog
                 Try
                     Execute(stmt, Nothing, False)
                 Catch ex As Exception
-                    Throw New InvalidOperationException(Path.GetFileName(file) & ": " & ex.Message & vbLf & "  in: " & stmt, ex)
+                    Throw New InvalidOperationException(Path.GetFileName(file) & ": " & Message(ex) & vbLf & "  in: " & stmt, ex)
                 End Try
             Next
             Exec("COMMIT")
@@ -96,8 +111,12 @@ Public Class Catalog
         End Try
     End Sub
 
-    ''' <summary>Runs one T-SQL statement; with fmtOnly a query gives its columns but no rows.</summary>
-    Public Function Execute(stmt As String, params As Dictionary(Of String, Object), fmtOnly As Boolean) As StatementResult
+    ''' <summary>
+    ''' Runs one T-SQL statement; with fmtOnly a query gives its columns but no rows, with browse
+    ''' also each column's table, name and key flag.
+    ''' </summary>
+    Public Function Execute(stmt As String, params As Dictionary(Of String, Object), fmtOnly As Boolean,
+                            Optional browse As Boolean = False) As StatementResult
         Dim r As New StatementResult
         Dim sql = TSql.Rewrite(stmt)
         If sql Is Nothing OrElse sql.Trim() = "" Then Return r
@@ -130,6 +149,13 @@ Public Class Catalog
                     End Try
                     r.Columns.Add(New Column With {.Name = rd.GetName(i)})
                 Next
+                If browse Then
+                    For Each info As DataRow In rd.GetSchemaTable().Rows
+                        Dim c = r.Columns(CInt(info("ColumnOrdinal")))
+                        c.BaseTable = info("BaseTableName").ToString() : c.BaseColumn = info("BaseColumnName").ToString()
+                        c.IsKey = info("IsKey").Equals(True) : c.IsIdentity = info("IsAutoIncrement").Equals(True)
+                    Next
+                End If
                 While Not fmtOnly AndAlso rd.Read()
                     Dim row(rd.FieldCount - 1) As Object
                     For i = 0 To row.Length - 1
@@ -149,6 +175,11 @@ Public Class Catalog
             End Using
         End Using
         Return r
+    End Function
+
+    ''' <summary>An exception's message on one line, without Mono.Data.Sqlite's "SQLite error" heading.</summary>
+    Public Shared Function Message(ex As Exception) As String
+        Return Regex.Replace(ex.Message, "^SQLite error\s*", "").Replace(vbCr, "").Replace(vbLf, " ")
     End Function
 
     Public Shared Function IsNull(v As Object) As Boolean

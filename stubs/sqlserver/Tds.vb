@@ -143,7 +143,7 @@ Public Class TdsWriter
     Public Sub ColMetadata(cols As List(Of Column))
         B(&H81) : U16(cols.Count)
         For Each c In cols
-            U32(0) : U16(1) ' user type; flags: nullable
+            U32(0) : U16(If(c.IsIdentity, &H19, &H9)) ' user type; flags: nullable, updatable unknown, identity
             Select Case c.Kind
                 Case ColKind.Int4 : B(&H26) : B(4)
                 Case ColKind.Int8 : B(&H26) : B(8)
@@ -156,6 +156,26 @@ Public Class TdsWriter
             End Select
             BVarChar(If(c.Name.Length > 128, c.Name.Substring(0, 128), c.Name))
         Next
+    End Sub
+
+    ' Browse mode: TABNAME (the base tables) and COLINFO (each column's table, key flag and name).
+    Public Sub BrowseInfo(cols As List(Of Column))
+        Dim tables = cols.Select(Function(c) c.BaseTable).Where(Function(t) Not String.IsNullOrEmpty(t)).Distinct().ToList()
+        If tables.Count = 0 Then Return
+        B(&HA4) : U16(tables.Sum(Function(t) 3 + 2 * t.Length))
+        For Each t In tables
+            B(1) : U16(t.Length) : Bytes(Encoding.Unicode.GetBytes(t))
+        Next
+        Dim info As New TdsWriter
+        For i = 0 To cols.Count - 1
+            Dim c = cols(i), table = tables.IndexOf(c.BaseTable) + 1
+            Dim rename = table > 0 AndAlso c.BaseColumn <> c.Name
+            info.B(i + 1) : info.B(table)
+            info.B(If(table = 0, 4, 0) Or If(c.IsKey, 8, 0) Or If(rename, &H20, 0))
+            If rename Then info.BVarChar(c.BaseColumn)
+        Next
+        Dim body = info.buf.ToArray()
+        B(&HA5) : U16(body.Length) : Bytes(body)
     End Sub
 
     Public Sub Row(cols As List(Of Column), values As Object())
@@ -221,7 +241,7 @@ Public Class Session
     Private ReadOnly stream As NetworkStream
     Private ReadOnly w As New TdsWriter
     Private cat As Catalog
-    Private fmtOnly, noCount As Boolean
+    Private fmtOnly, noCount, browse As Boolean
 
     Public Sub New(client As TcpClient)
         Me.client = client
@@ -403,20 +423,25 @@ Public Class Session
     Private Sub RunStatements(text As String, params As Dictionary(Of String, Object), inProc As Boolean)
         Dim stmts = TSql.Split(text)
         For i = 0 To stmts.Count - 1
-            Dim m = Regex.Match(stmts(i), "^SET\s+(FMTONLY|NOCOUNT)\s+(ON|OFF)\b", RegexOptions.IgnoreCase)
+            Dim m = Regex.Match(stmts(i), "^SET\s+(FMTONLY|NOCOUNT|NO_BROWSETABLE)\s+(ON|OFF)\b", RegexOptions.IgnoreCase)
             If m.Success Then
                 Dim value = m.Groups(2).Value.ToUpperInvariant() = "ON"
-                If m.Groups(1).Value.ToUpperInvariant() = "FMTONLY" Then fmtOnly = value Else noCount = value
+                Select Case m.Groups(1).Value.ToUpperInvariant()
+                    Case "FMTONLY" : fmtOnly = value
+                    Case "NOCOUNT" : noCount = value
+                    Case Else : browse = value
+                End Select
             End If
             Dim res As StatementResult
             Try
-                res = cat.Execute(stmts(i), params, fmtOnly)
+                res = cat.Execute(stmts(i), params, fmtOnly, browse)
             Catch ex As Exception
-                Fail(ex.Message.Replace(vbCr, "").Replace(vbLf, " ") & " [" & stmts(i) & "]", inProc)
+                Fail(Catalog.Message(ex) & " [" & stmts(i) & "]", inProc)
                 Return
             End Try
             If res.Columns IsNot Nothing Then
                 w.ColMetadata(res.Columns)
+                If browse Then w.BrowseInfo(res.Columns)
                 For Each row In res.Rows
                     w.Row(res.Columns, row)
                 Next
