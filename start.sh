@@ -4,8 +4,8 @@
 # program, on $DISPLAY or else under Xvfb.
 set -eu
 cd "$(dirname "$0")"
-dotnet build src/Infringements.vbproj -nologo -v q
-dotnet build stubs/sqlserver/SqlServer.vbproj -nologo -v q
+dotnet build src/Infringements.vbproj -nologo -v q -clp:ErrorsOnly
+dotnet build stubs/sqlserver/SqlServer.vbproj -nologo -v q -clp:ErrorsOnly
 export MONO_IOMAP=all
 server=stubs/sqlserver/bin/Debug/net48/SqlServer.exe
 mono $server --setup

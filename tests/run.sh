@@ -3,8 +3,8 @@
 # The tests get their own home folder, registry and catalog, and a stand-in on port $TEST_SQL_PORT (14330).
 set -eu
 cd "$(dirname "$0")/.."
-dotnet build stubs/sqlserver/SqlServer.vbproj -nologo -v q
-dotnet build tests/Infringements.Tests.vbproj -nologo -v q
+dotnet build stubs/sqlserver/SqlServer.vbproj -nologo -v q -clp:ErrorsOnly
+dotnet build tests/Infringements.Tests.vbproj -nologo -v q -clp:ErrorsOnly
 
 runner=${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452
 work=$(mktemp -d)
