@@ -22,6 +22,8 @@ Partial Public Class frmInfringementsTDCS
     Friend WithEvents btnCreateReports As System.Windows.Forms.ToolStripMenuItem
 
     Dim colReports As Collection
+    ' The designer group of each report, by tag (a list view drops an item's group when cleared)
+    Dim colReportsGroups As Collection
 
 #Region "REPORTING"
 
@@ -148,10 +150,12 @@ Partial Public Class frmInfringementsTDCS
 
         ' Store the reports list view items in a collection for future filtering
         colReports = New Microsoft.VisualBasic.Collection
+        colReportsGroups = New Microsoft.VisualBasic.Collection
         ' The snapshot is taken after the Controller removals above. Filtering from colReports
         ' therefore never brings back the removed protocol reports.
         For Each ListViewItem As ListViewItem In lstReports.Items
             colReports.Add(ListViewItem)
+            colReportsGroups.Add(ListViewItem.Group, ListViewItem.Tag)
         Next
 
         If Not Security.IsRegistered(False) Then

@@ -164,7 +164,7 @@ Partial Public Class frmInfringementsTDCS
 
         lstReports.Items.Clear()
         For Each LVI As ListViewItem In colReports
-            Dim _GroupIndex = 1
+            Dim _GroupIndex = lstReports.Groups.IndexOf(colReportsGroups(LVI.Tag))
             If LVI.Tag = "ConsolidatedReportTag" Or LVI.Tag = "ConsolidatedTOPReportTag" Then
                 _GroupIndex = 0
             ElseIf LVI.Tag = "ConsolidatedReportDriverTag" _
@@ -177,7 +177,7 @@ Partial Public Class frmInfringementsTDCS
             End If
             ' lstReports must have at least three groups. Group 0 holds the two site-level
             ' consolidated reports, group 2 the driver-level and vedette consolidated ones, and
-            ' group 1 everything else.
+            ' every other report keeps its own group.
             LVI.Group = lstReports.Groups(_GroupIndex)
             lstReports.Items.Add(LVI)
         Next

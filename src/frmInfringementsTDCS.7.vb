@@ -53,11 +53,12 @@ Partial Public Class frmInfringementsTDCS
             ' drivers with infringements on incidents at those sites.
             If Not modInfringements.Controller Then
                 If lstSites.CheckedItems.Count > 0 Then
-                    'get machine drivers
-                    cmd = modInfringements.GetCommand("SELECT DISTINCT Driver.DriverID, Driver.Forename, Driver.Surname, Driver_Activity.StartTime, Driver.KeyNo" & _
+                    'get machine drivers, once each, with their first and last activity at these sites (the First / Last Act. columns)
+                    cmd = modInfringements.GetCommand("SELECT Driver.DriverID, Driver.Forename, Driver.Surname, MIN(Driver_Activity.StartTime) AS CardValidFrom, MAX(Driver_Activity.StartTime) AS CardX, Driver.KeyNo" & _
                                     " FROM Driver INNER JOIN Driver_Activity ON Driver.DriverID=Driver_Activity.DriverID" & _
                                     " WHERE Driver_Activity.SiteID IN (" & strSites & ")" & _
                                     " AND ConsideredDriver = " & TrueCharacter & " AND Driver.ProhibitUse = " & FalseCharacter & _
+                                    " GROUP BY Driver.DriverID, Driver.Forename, Driver.Surname, Driver.KeyNo" & _
                                     " ORDER BY Driver.Surname,Driver.Forename", modInfringements.cnDB)
                 Else
                     'if no sites selected then blank list
@@ -90,12 +91,12 @@ Partial Public Class frmInfringementsTDCS
                     objItems.SubItems.Add("")
                 End If
                 If Not IsDBNull(rd.Item("CardValidFrom")) Then
-                    objItems.SubItems.Add(rd.Item("CardValidFrom").ToDateString)
+                    objItems.SubItems.Add(rd.Item("CardValidFrom").ToShortDateString)
                 Else
                     objItems.SubItems.Add("")
                 End If
                 If Not IsDBNull(rd.Item("CardX")) Then
-                    objItems.SubItems.Add(rd.Item("CardX").ToDateString)
+                    objItems.SubItems.Add(rd.Item("CardX").ToShortDateString)
                 Else
                     objItems.SubItems.Add("")
                 End If
@@ -225,11 +226,13 @@ Partial Public Class frmInfringementsTDCS
         If cnDB.State = ConnectionState.Open Then
             If Not modInfringements.Controller Then
                 If lstSites.CheckedItems.Count > 0 Then
-                    cmd = modInfringements.GetCommand("SELECT DISTINCT Vehicle.VehicleID, Vehicle.RegNumber AS Vehicle, Vehicle_Activity.StartTime, Vehicle.KeyNo" & _
+                    ' Once each, with the first and last activity and the site it was at (the highest ID if several)
+                    cmd = modInfringements.GetCommand("SELECT Vehicle.VehicleID, Vehicle.RegNumber AS Vehicle, MIN(Vehicle_Activity.StartTime) AS CardValidFrom, MAX(Vehicle_Activity.StartTime) AS CardX, MAX(Vehicle_Activity.CurrentSiteID) AS CurrentSiteID, Vehicle.KeyNo" & _
                             " FROM Vehicle" & _
                             " INNER JOIN Vehicle_Activity ON Vehicle.VehicleID=Vehicle_Activity.VehicleID" & _
                             " WHERE Vehicle_Activity.SiteID IN (" & strSites & ")" & _
                             " AND ConsideredCar = " & TrueCharacter & _
+                            " GROUP BY Vehicle.VehicleID, Vehicle.RegNumber, Vehicle.KeyNo" & _
                             " ORDER BY Vehicle.RegNumber", modInfringements.cnDB)
                 Else
                     ' If no sites are selected, display no results in vehicle list.
@@ -263,12 +266,12 @@ Partial Public Class frmInfringementsTDCS
                     objItems.SubItems.Add("")
                 End If
                 If Not IsDBNull(rd.Item("CardValidFrom")) Then
-                    objItems.SubItems.Add(rd.Item("CardValidFrom").ToDateString)
+                    objItems.SubItems.Add(rd.Item("CardValidFrom").ToShortDateString)
                 Else
                     objItems.SubItems.Add("")
                 End If
                 If Not IsDBNull(rd.Item("CardX")) Then
-                    objItems.SubItems.Add(rd.Item("CardX").ToDateString)
+                    objItems.SubItems.Add(rd.Item("CardX").ToShortDateString)
                 Else
                     objItems.SubItems.Add("")
                 End If

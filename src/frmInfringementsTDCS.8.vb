@@ -7,15 +7,18 @@ Partial Public Class frmInfringementsTDCS
 
 
     ''' <summary>
-    ''' Recomputes the status columns of every driver row for the selected period. It runs on value
-    ''' changes of the listed controls only, not when a period option is switched.
+    ''' Recomputes the status columns of every driver row for the selected period, whenever a period
+    ''' value or option changes.
     ''' </summary>
     Private Sub ListDriverHasActivity(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
         udPeriodYear.ValueChanged, _
         udPeriodMonth.ValueChanged, _
         udPeriodLastDays.ValueChanged, _
+        optPeriodLastDays.CheckedChanged, _
         dtpPeriodIndividualTo.ValueChanged, _
-        dtpPeriodIndividualFrom.ValueChanged
+        dtpPeriodIndividualFrom.ValueChanged, _
+        optPeriodIndividual.CheckedChanged, _
+        optPeriodMonth.CheckedChanged
         Dim datFrom As Date, datTo As Date
         Dim lstlvi As ListViewItem
         Dim i As Integer
