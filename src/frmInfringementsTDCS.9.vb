@@ -117,9 +117,9 @@ Partial Public Class frmInfringementsTDCS
     End Sub
 
     ''' <summary>
-    ''' Shows the driver list when any ticked report is in group Detail, and the vehicle list when
-    ''' any is in Speed or ExtraDetail. Otherwise the matching label is shown. With nothing ticked,
-    ''' the driver list stays visible and the vehicle list is hidden.
+    ''' Shows the driver list when any ticked report is in group Speed or Detail, and the vehicle
+    ''' list when any is in Speed or ExtraDetail. Otherwise the matching label is shown. With nothing
+    ''' ticked, the driver list stays visible and the vehicle list is hidden.
     ''' </summary>
     Private Sub CheckDriversVehiclesSelected()
         Try
@@ -131,7 +131,7 @@ Partial Public Class frmInfringementsTDCS
             Else
                 Dim blnItem As Boolean = False
                 For Each lviItem As ListViewItem In lstReports.CheckedItems
-                    If lviItem.Group.Name = "Detail" Then
+                    If lviItem.Group.Name = "Speed" Or lviItem.Group.Name = "Detail" Then
                         blnItem = True
                         Exit For
                     End If
