@@ -155,6 +155,12 @@ Public Class WizardTests
         Assert.False(frm.lstEventsFaults.Items(1).Checked)
         Assert.Equal(32, frm.lstEventsFaults.Items.Count)
         Assert.Equal("Tester", frm.cmbEvaluatedBy.Text)
+        ' The first-run choices go back, for the tests that follow.
+        frm.cmbWizardType.SelectedIndex = 0
+        frm.optPeriodMonth.Checked = True
+        frm.chkUTC.Checked = True
+        frm.lstReports.Items(3).Checked = False
+        frm.cmbEvaluatedBy.Text = ""
         frm.Close()
     End Sub
 End Class
