@@ -81,6 +81,10 @@ Public Class Activity
     Public dbChartID As Integer = 0
     Public Vehicle As String
     Public VehicleVIN As String
+    Public Driver1, Driver2 As Boolean 'The card was in the first / second driver slot
+    ' The break right before this driving and whether it qualifies; the TDCS data marks neither
+    Public BreakBefore As Integer = 0
+    Public QualifyingBreak As Boolean = False
 
     ''' <summary>
     ''' A RestBreak met after other parts have already been taken off sets the result to Duration
@@ -127,6 +131,19 @@ Public Class Activity
         Me.StartTime = ActivityStartTime
         Me.Duration = ActivityDuration
     End Sub
+    ''' <summary>
+    ''' Start and end as one date and time.
+    ''' </summary>
+    ReadOnly Property TimeFrom() As Date
+        Get
+            Return StartDate.AddMinutes(StartTime)
+        End Get
+    End Property
+    ReadOnly Property TimeTo() As Date
+        Get
+            Return TimeFrom.AddMinutes(myDuration)
+        End Get
+    End Property
     ''' <summary>
     ''' Joins each date with its time as text and converts it back to a Date, so the parsing follows
     ''' the current culture. The result is negative when Activity2 starts before Activity1 ends.
@@ -322,6 +339,16 @@ Public Class Activity
     ReadOnly Property DurationDay() As Integer
         Get
             Return Duration - DurationNight
+        End Get
+    End Property
+    ''' <summary>
+    ''' The night time that falls on the start date, as text. Example: 21:00 for 6 hours gives
+    ''' 02:00 (22:00 to midnight).
+    ''' </summary>
+    ReadOnly Property DurationNightFirst() As String
+        Get
+            Dim intEnd As Integer = Math.Min(StartTime + myDuration, 1440)
+            Return GetTimeString(Math.Max(0, Math.Min(intEnd, 6 * 60) - StartTime) + Math.Max(0, intEnd - Math.Max(StartTime, 22 * 60)))
         End Get
     End Property
 

@@ -70,7 +70,7 @@ Public Class Chart
             If Activities.Count > 0 Then
                 ' The last activity supplies the end date. With no activities, EndDate stays
                 ' StartDate.
-                EndDate = Activities(Activities.Count).Original(Original)
+                EndDate = Activities(Activities.Count).EndDate(Original)
             End If
         End Get
     End Property

@@ -367,7 +367,7 @@ Partial Public Class Driver
 
         For i = 1 To Activities.Count
             If Activities.Item(i).Type = Activity.ActivityType.Rest Then
-                lngWeeklyRest = Activities.Item(i).UnallocatedDuration(Activity.ActivityPartType.WeeklyRest)
+                lngWeeklyRest = Activities.Item(i).DurationWithoutPart(Activity.ActivityPartType.WeeklyRest)
 
                 ' With the default of 24 the threshold is 1440 minutes. The part is capped at
                 ' 2700, so 3000 unallocated minutes give a 2700-minute weekly part.

@@ -14,12 +14,12 @@ Partial Public Class Driver
         datEndOfWeek = datStartOfWeek.AddDays(6)
 
         For j As Integer = 1 To Activities.Count
-            Dim datAct As Date = MyCDate(Activities(j).Day.ToShortDateString & " " & GetTimeString(Activities(j).StartTime))
+            Dim datAct As Date = MyCDate(Activities(j).StartDate.ToShortDateString & " " & GetTimeString(Activities(j).StartTime))
             ' An activity starting exactly at datStartOfWeek is excluded; the window ends at the
             ' start of Sunday.
             If (datAct > datStartOfWeek) And (datAct <= datEndOfWeek) Then
                 If Activities(j).Type = Activity.ActivityType.Rest Then
-                    Dim intLen As Integer = Activities(j).Duration(Activity.ActivityPartType.WeeklyRest)
+                    Dim intLen As Integer = Activities(j).PartDuration(Activity.ActivityPartType.WeeklyRest)
 
                     If intLen > intLength Then
                         intStart = j

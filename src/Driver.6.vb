@@ -6,7 +6,7 @@ Partial Public Class Driver
     ''' breach is added to Infringements, and usually also to the shift or activity it concerns. A
     ''' name that matches no Case does nothing. Durations and times are in minutes, and start times
     ''' count from midnight of the start date, so 1440 is one day. Some cases depend on others
-    ''' having run first: MinDailyBreak sets IsReducedRest, which MaxDailyPeriod reads, and
+    ''' having run first: MinDailyBreak sets ShortDailyRest, which MaxDailyPeriod reads, and
     ''' MinWeeklyBreak sets the MustCompensate that WeeklyRestCompensation reads. Breaks and rests
     ''' are marked by appending ActivityParts, so running a case twice on the same data adds the
     ''' parts twice.
@@ -147,9 +147,9 @@ Partial Public Class Driver
                         ' driving activity that starts outside the current Monday to Sunday range
                         ' closes that week, and the closed week is checked at that point.
                         If Activities(i).StartDate < startweekDate Or Activities(i).StartDate > endweekDate Then
-                            ' intStartTimeContinuousDurationAcum holds the ShiftIdx of the
+                            ' intStartTimeContinuousDurationAcum holds the ShiftNumber of the
                             ' activity that crossed the limit, not a time. A breach is reported
-                            ' only when that ShiftIdx is above 0.
+                            ' only when that ShiftNumber is above 0.
                             If intContinuousDurationAcum > intMaxDuration And intStartTimeContinuousDurationAcum > 0 Then
                                 Infringement = New Infringement()
 
@@ -177,7 +177,7 @@ Partial Public Class Driver
                                     intStartTime -= 1440
                                     d = d.AddDays(1)
                                 End While
-                                intStartTimeContinuousDurationAcum = Activities(i).ShiftIdx
+                                intStartTimeContinuousDurationAcum = Activities(i).ShiftNumber
                             End If
                         End If
                         intContinuousDurationAcum += Activities(i).Duration
@@ -317,7 +317,7 @@ Partial Public Class Driver
                     blnDriving = False
                     intFirstIdx = 0
                     ' Shifts with no more than 3h of driving are not checked.
-                    If Shifts(m).TypeDuration(Activity.ActivityType.Driving) > 180 Then
+                    If Shifts(m).ActivitiesDuration(Activity.ActivityType.Driving) > 180 Then
                         For j = 1 To Shifts(m).Activities.Count
                             If Shifts(m).Activities(j).Type = Activity.ActivityType.Driving Then
                                 ' The limit is reset for each driving activity. The 180-minute
@@ -327,8 +327,8 @@ Partial Public Class Driver
                                 intMaxDriving = 270
                                 If blnInternationalCarriageOfPassengers Then
                                     If Shifts(m).Activities(j).StartDate > DateSerial(2014, 1, 1) Then
-                                        If Shifts(m).Activities(j).IsMultiMan = False Then
-                                            If Shifts(m).Activities(j).NightDuration > 0 Then intMaxDriving = 180
+                                        If Shifts(m).Activities(j).TwoDrivers = False Then
+                                            If Shifts(m).Activities(j).DurationNight > 0 Then intMaxDriving = 180
                                         End If
                                     End If
                                 End If
@@ -648,10 +648,10 @@ Partial Public Class Driver
                                 If i > 1 Then
                                     intShift = 0
                                     ' The first part of the split is looked for in the shift of
-                                    ' the nearest earlier activity with ShiftIdx above 0.
+                                    ' the nearest earlier activity with ShiftNumber above 0.
                                     For n = i - 1 To 1 Step -1
-                                        If Activities(n).ShiftIdx > 0 Then
-                                            intShift = Activities(n).ShiftIdx
+                                        If Activities(n).ShiftNumber > 0 Then
+                                            intShift = Activities(n).ShiftNumber
                                             Exit For
                                         End If
                                     Next
@@ -687,13 +687,13 @@ Partial Public Class Driver
                                 Infringement.StartDate = Activities(i).StartDate
                                 Infringement.StartTime = Activities(i).StartTime
                                 ' With a 540 minimum, the short rest still uses one of the three
-                                ' reduced rests and is flagged IsReducedRest, which MaxDailyPeriod
+                                ' reduced rests and is flagged ShortDailyRest, which MaxDailyPeriod
                                 ' counts.
                                 If intMinRest = 540 Then
                                     Infringement.Description = Translate("Reduced daily rest of less than 9h", "")
                                     If intReducedRestCount < 3 Then
                                         intReducedRestCount += 1
-                                        Activities(i).IsReducedRest = True
+                                        Activities(i).ShortDailyRest = True
                                     End If
                                 ElseIf intMinRest = 660 Then
                                     Infringement.Description = Translate("Daily rest of less than 11h", "")
@@ -737,20 +737,20 @@ Partial Public Class Driver
                 intReducedRests = 0
                 For i = 1 To Activities.Count
                     ' At the start, and at each weekly rest, intReducedRests is preset to the
-                    ' number of rests flagged IsReducedRest before the next weekly rest. This only
+                    ' number of rests flagged ShortDailyRest before the next weekly rest. This only
                     ' works if MinDailyBreak has already run.
                     If Activities(i).PartDuration(Activity.ActivityPartType.WeeklyRest) > 0 Or i = 1 Then
                         intReducedRests = 0
                         For j = i + 1 To Activities.Count
-                            If Activities(j).IsReducedRest Then intReducedRests += 1
+                            If Activities(j).ShortDailyRest Then intReducedRests += 1
                             If Activities(j).PartDuration(Activity.ActivityPartType.WeeklyRest) > 0 Then Exit For
                         Next
                     End If
-                    ' Only daily rests outside any shift (ShiftIdx 0) are checked here, against
+                    ' Only daily rests outside any shift (ShiftNumber 0) are checked here, against
                     ' intShift, the shift last seen before them.
-                    If Activities(i).PartDuration(Activity.ActivityPartType.DailyRest) > 0 And Activities(i).ShiftIdx = 0 Then
+                    If Activities(i).PartDuration(Activity.ActivityPartType.DailyRest) > 0 And Activities(i).ShiftNumber = 0 Then
                         If intShift > 0 Then
-                            If Shifts(intShift).IsMultiMan Then
+                            If Shifts(intShift).TwoDrivers Then
                                 ' Shift duration plus the counted rest must fit in 30h (1800) with
                                 ' multi-manning, or 24h (1440) otherwise.
                                 intMaxPeriod = 1800
@@ -789,14 +789,14 @@ Partial Public Class Driver
                                 Else
                                     Infringement.LegislationType = Shift.LegislationType.Regulations
                                 End If
-                                If Shifts(intShift).IsMultiMan Then Infringement.Comment = Translate("Multi-manning", "")
+                                If Shifts(intShift).TwoDrivers Then Infringement.Comment = Translate("Multi-manning", "")
                                 Infringements.Add(Infringement)
                                 Activities(i).Infringements.Add(Infringement)
                                 Shifts(intShift).Infringements.Add(Infringement)
                             End If
                         End If
-                    ElseIf Activities(i).ShiftIdx <> intShift Then
-                        intShift = Activities(i).ShiftIdx
+                    ElseIf Activities(i).ShiftNumber <> intShift Then
+                        intShift = Activities(i).ShiftNumber
                     End If
                 Next
 

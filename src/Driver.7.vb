@@ -57,16 +57,16 @@ Partial Public Class Driver
     ''' </summary>
     Private Function BreakIsActivityType(ByVal tmpDriver As Driver, ByVal intShift As Integer, ByVal intBreak As Integer) As Boolean
         BreakIsActivityType = False
-        Select Case tmpDriver.Shifts(intShift).Breaks(intBreak).ActivityType
+        Select Case tmpDriver.Shifts(intShift).Activities(intBreak).Type
             Case Activity.ActivityType.Rest : BreakIsActivityType = True
             Case Activity.ActivityType.Passive
-                If blnSecurityBreak2DriversFromPassive Then If tmpDriver.Shifts(intShift).DriverTwo Then BreakIsActivityType = True
+                If blnSecurityBreak2DriversFromPassive Then If tmpDriver.Shifts(intShift).TwoDrivers Then BreakIsActivityType = True
                 ' Reached only if the two-driver rule did not apply. Passive time then stands in
                 ' for rest only in a shift with no rest activity at all.
-                If Not BreakIsActivityType And blnSecurityBreakFromPassive Then If tmpDriver.Shifts(intShift).ActivitiesCount(Activity.ActivityType.Rest) = 0 Then BreakIsActivityType = True
+                If Not BreakIsActivityType And blnSecurityBreakFromPassive Then If tmpDriver.Shifts(intShift).ActivitiesDuration(Activity.ActivityType.Rest) = 0 Then BreakIsActivityType = True
             Case Activity.ActivityType.Active
                 ' Active time likewise counts only in a shift with no rest activity.
-                If blnSecurityBreakFromActive Then If tmpDriver.Shifts(intShift).ActivitiesCount(Activity.ActivityType.Rest) = 0 Then BreakIsActivityType = True
+                If blnSecurityBreakFromActive Then If tmpDriver.Shifts(intShift).ActivitiesDuration(Activity.ActivityType.Rest) = 0 Then BreakIsActivityType = True
         End Select
     End Function
     Private Function Is561Rest(ByVal tmpDriver As Driver, ByVal intActivity As Integer) As Boolean
@@ -75,16 +75,16 @@ Partial Public Class Driver
             Dim intShift As Integer
             ' Activities is 1-based, so a previous neighbour exists only when the index is above 1
             ' and a next one only below Count. A rest long enough for 561 is refused only when
-            ' both neighbours belong to AETR shifts. A missing neighbour or a ShiftID of 0 leaves
+            ' both neighbours belong to AETR shifts. A missing neighbour or a ShiftNumber of 0 leaves
             ' it a 561 rest.
             If intActivity > 1 Then
-                intShift = tmpDriver.Activities.Item(intActivity - 1).ShiftID
+                intShift = tmpDriver.Activities.Item(intActivity - 1).ShiftNumber
                 If intShift > 0 Then
-                    If tmpDriver.Shifts.Item(intShift).ShiftType = Shift.LegislationType.AETR Then
+                    If tmpDriver.Shifts.Item(intShift).Legislation = Shift.LegislationType.AETR Then
                         If intActivity < tmpDriver.Activities.Count Then
-                            intShift = tmpDriver.Activities.Item(intActivity + 1).ShiftID
+                            intShift = tmpDriver.Activities.Item(intActivity + 1).ShiftNumber
                             If intShift > 0 Then
-                                If tmpDriver.Shifts.Item(intShift).ShiftType = Shift.LegislationType.AETR Then
+                                If tmpDriver.Shifts.Item(intShift).Legislation = Shift.LegislationType.AETR Then
                                     Is561Rest = False : Exit Function
                                 End If
                             End If
@@ -101,13 +101,13 @@ Partial Public Class Driver
         ' No duration check here. A rest is AETR only when both neighbours exist and sit in AETR
         ' shifts, which is the exact case Is561Rest refuses.
         If intActivity > 1 Then
-            intShift = tmpDriver.Activities.Item(intActivity - 1).ShiftID
+            intShift = tmpDriver.Activities.Item(intActivity - 1).ShiftNumber
             If intShift > 0 Then
-                If tmpDriver.Shifts.Item(intShift).ShiftType = Shift.LegislationType.AETR Then
+                If tmpDriver.Shifts.Item(intShift).Legislation = Shift.LegislationType.AETR Then
                     If intActivity < tmpDriver.Activities.Count Then
-                        intShift = tmpDriver.Activities.Item(intActivity + 1).ShiftID
+                        intShift = tmpDriver.Activities.Item(intActivity + 1).ShiftNumber
                         If intShift > 0 Then
-                            If tmpDriver.Shifts.Item(intShift).ShiftType = Shift.LegislationType.AETR Then
+                            If tmpDriver.Shifts.Item(intShift).Legislation = Shift.LegislationType.AETR Then
                                 IsAETRRest = True
                             End If
                         End If
@@ -122,7 +122,7 @@ Partial Public Class Driver
             ' Walks backward past zero-length entries, so the nearest activity that actually
             ' lasted decides whether the shift had a second driver.
             For intIndex As Integer = intActivity - 1 To 1 Step -1
-                If tmpDriver.Activities.Item(intIndex).ActivityDuration > 0 Then IsTwoDriversRest = tmpDriver.Shifts(tmpDriver.Activities.Item(intIndex).ShiftID).DriverTwo : Exit Function
+                If tmpDriver.Activities.Item(intIndex).Duration > 0 Then IsTwoDriversRest = tmpDriver.Shifts(tmpDriver.Activities.Item(intIndex).ShiftNumber).TwoDrivers : Exit Function
             Next
         End If
     End Function

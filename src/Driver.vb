@@ -24,7 +24,7 @@ Partial Public Class Driver
     ''' <summary>
     ''' Hours from the setting are turned into minutes, so the default 8 gives 480.
     ''' </summary>
-    Private intRestFromOriginal As Integer = (GetSetting("INFRINGEMENTS", "NIGHTSTART", "", 8)) * 60
+    Private intRestFromOriginal As Integer = (GetSetting("INFRINGEMENTS", "NIGHTSTART", "NightStart", 8)) * 60
     Public FreePeriods As Collection
 
     Public Sub New(ByVal DriverID As Object, ByVal DriverName As String)
@@ -79,9 +79,9 @@ Partial Public Class Driver
 
         HaveActivityDate = False
         For I As Integer = 1 To Activities.Count
-            If (Activities(I).Dat1 = Dat Or Activities(I).Dat2 = Dat) And Activities(I).ActivityMode <> Activity.ActivityType.Rest Then
+            If (Activities(I).StartDate = Dat Or Activities(I).EndDate = Dat) And Activities(I).Type <> Activity.ActivityType.Rest Then
                 HaveActivityDate = True : Exit For
-            ElseIf Activities(I).Dat1 > Dat Then
+            ElseIf Activities(I).StartDate > Dat Then
                 Exit For
             End If
         Next
@@ -92,9 +92,9 @@ Partial Public Class Driver
         ' A result of 0 can mean either no non-rest activity that day or one starting at midnight.
         FirstActivityTimeDate = 0
         For I As Integer = 1 To Activities.Count
-            If (Activities(I).Dat1 = Dat And Activities(I).ActivityMode <> Activity.ActivityType.Rest) Then
+            If (Activities(I).StartDate = Dat And Activities(I).Type <> Activity.ActivityType.Rest) Then
                 FirstActivityTimeDate = Activities(I).StartTime : Exit For
-            ElseIf Activities(I).Dat1 > Dat Then
+            ElseIf Activities(I).StartDate > Dat Then
                 Exit For
             End If
         Next
@@ -106,9 +106,9 @@ Partial Public Class Driver
         ' returned when nothing matches.
         LastActivityTimeDate = 1440
         For I As Integer = 1 To Activities.Count
-            If (Activities(I).Dat1 = Dat And Activities(I).ActivityMode <> Activity.ActivityType.Rest) Then
+            If (Activities(I).StartDate = Dat And Activities(I).Type <> Activity.ActivityType.Rest) Then
                 LastActivityTimeDate = Activities(I).EndTime
-            ElseIf Activities(I).Dat1 > Dat Then
+            ElseIf Activities(I).StartDate > Dat Then
                 Exit For
             End If
         Next

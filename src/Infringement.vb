@@ -45,6 +45,15 @@ Class Infringement
         End Get
     End Property
 
+    ''' <summary>
+    ''' The code (Tag) of this infringement's rule in the TDCS infringements list.
+    ''' </summary>
+    Public ReadOnly Property Group() As String
+        Get
+            Return CStr(frmInfringementsTDCS.lstInfringements.Items.Item(Me.Type).Tag)
+        End Get
+    End Property
+
     Public ReadOnly Property TextAbbr()
         Get
             'get the abbreviated text

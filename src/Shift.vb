@@ -64,7 +64,7 @@ Public Class Shift
             A = 0
 
             For I As Integer = 1 To Activities.Count
-                A += Activities(I).Duration(Type)
+                A += Activities(I).PartDuration(Type)
             Next
 
             Return A
@@ -135,7 +135,7 @@ Public Class Shift
             A = 0
 
             For I As Integer = 1 To Activities.Count
-                A += Activities(I).NightTime
+                A += Activities(I).DurationNight
             Next
 
             Return A
@@ -241,7 +241,7 @@ Public Class Shift
                 ' current activity, because it is increased only after the checks.
                 If Activities.Item(I).Type = Activity.ActivityType.Driving Then
 
-                    If Activities.Item(I).FatigueBox Then
+                    If Activities.Item(I).TwoDrivers Then
 
                         If Not T Then
                             If NoFatigueBoxes <= S Then
@@ -316,4 +316,124 @@ Public Class Shift
 
     End Function
 
+    '*********************************************************
+    'The members the evaluation tab shows for a shift
+    '*********************************************************
+
+    Public ReadOnly Property TimeDate() As Date
+        Get
+            Return StartDate.AddMinutes(StartTime)
+        End Get
+    End Property
+
+    ' The time in the shift that is not work time
+    Public ReadOnly Property IdleTime() As Integer
+        Get
+            Return Duration - WorkTime
+        End Get
+    End Property
+
+    ' True when no daily rest closes the shift, so the next shift is evaluated with it
+    Public ReadOnly Property EvaluatedNext() As Boolean
+        Get
+            Return IsNothing(DailyRest)
+        End Get
+    End Property
+
+    Public ReadOnly Property sShiftName() As String
+        Get
+            Return TimeDate.ToShortDateString & " " & GetTimeString(StartTime)
+        End Get
+    End Property
+
+    Public ReadOnly Property sShiftComment() As String
+        Get
+            Return EndDate.ToShortDateString & " " & GetTimeString(EndTime)
+        End Get
+    End Property
+
+    ' The shift read as a file of activity records: nActivities and kwFileShift(i)
+    Public ReadOnly Property kwFileShift() As Shift
+        Get
+            Return Me
+        End Get
+    End Property
+
+    Public ReadOnly Property nActivities() As Integer
+        Get
+            Return Activities.Count
+        End Get
+    End Property
+
+    Default Public ReadOnly Property Item(ByVal Index As Integer) As FileShiftActivity
+        Get
+            Return New FileShiftActivity(Me, Index)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Chart Index of the shift. A shift read without charts (TDCS) gets one chart of its own
+    ''' activities.
+    ''' </summary>
+    Public Function GetChart(ByVal Index As Integer) As Chart
+        If Index <= Charts.Count Then Return Charts(Index)
+        Dim C As New Chart
+        C.StartDate = StartDate
+        C.StartTime = StartTime
+        For Each A As Activity In Activities
+            C.Activities.Add(A)
+        Next
+        Return C
+    End Function
+
+End Class
+
+''' <summary>
+''' Activity Index of a shift as one record of the shift's file (Shift.kwFileShift).
+''' </summary>
+Public Class FileShiftActivity
+    Public oActivities As Activity.ActivityType
+    Public nMinsActivity, nMinsStartTime As Integer
+    ' The driving in the shift before and after the activity
+    Public nMinsBeforeDriving, nMinsAfterDriving As Integer
+    Public sComments As String
+    ' Not driving, and whether it counts as work time
+    Public bSecondaryActivity, bWorkInHours As Boolean
+    ' Descriptions and durations: other activities within this one (none in TDCS data), and its parts
+    Public oActivitiesTimes As New Collection
+    Public oPartsofActivity As New Collection
+    Private Act As Activity
+
+    Public Sub New(ByVal S As Shift, ByVal Index As Integer)
+        Act = S.Activities(Index)
+        oActivities = Act.Type
+        nMinsActivity = Act.Duration
+        nMinsStartTime = Act.StartTime
+        sComments = Act.GetName
+        bSecondaryActivity = Act.Type <> Activity.ActivityType.Driving
+        bWorkInHours = Act.Type = Activity.ActivityType.Active
+        For I As Integer = 1 To S.Activities.Count
+            If S.Activities(I).Type = Activity.ActivityType.Driving And I < Index Then nMinsBeforeDriving += S.Activities(I).Duration
+            If S.Activities(I).Type = Activity.ActivityType.Driving And I > Index Then nMinsAfterDriving += S.Activities(I).Duration
+        Next
+        For Each P As Activity.ActivityPart In Act.ActivityParts
+            oPartsofActivity.Add(New FileShiftTime(P.TextAbbr, P.Duration))
+        Next
+    End Sub
+
+    Public ReadOnly Property oPartofActivity(ByVal PartType As Activity.ActivityPartType) As Integer
+        Get
+            Return Act.PartDuration(PartType)
+        End Get
+    End Property
+End Class
+
+Public Class FileShiftTime
+    Public sDescription As String
+    Public nDuration As Integer
+
+    Public Sub New(ByVal Description As String, ByVal Duration As Integer)
+        sDescription = Description
+        nDuration = Duration
+    End Sub
 End Class

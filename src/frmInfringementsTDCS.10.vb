@@ -89,13 +89,13 @@ Partial Public Class frmInfringementsTDCS
         If cmbEvaluatedBy.Text.Length > 0 Then
             ' Apostrophes are doubled because the name goes inside a quoted DataTable.Select
             ' filter, so a name such as O'Neil still matches instead of breaking the expression.
-            Dim drEvaluatedBy() As DataRow = dsEvaluatedBy.Tables("tblEvaluatedBy").Select("EvaluatedBy='" & cmbEvaluatedBy.Text.Replace("'", "''") & "'")
+            Dim drEvaluatedBy() As DataRow = dsEvaluatedBy.Tables("EvaluatedBy").Select("EvaluatedBy='" & cmbEvaluatedBy.Text.Replace("'", "''") & "'")
             ' A name already in the table is not added again, but the whole data set is still
             ' written back to the file.
             If drEvaluatedBy.Length = 0 Then
-                Dim drEvaluatedByRow As DataRow = dsEvaluatedBy.Tables("tblEvaluatedBy").NewRow
+                Dim drEvaluatedByRow As DataRow = dsEvaluatedBy.Tables("EvaluatedBy").NewRow
                 drEvaluatedByRow.Item("EvaluatedBy") = cmbEvaluatedBy.Text
-                dsEvaluatedBy.Tables("tblEvaluatedBy").Rows.Add(drEvaluatedByRow)
+                dsEvaluatedBy.Tables("EvaluatedBy").Rows.Add(drEvaluatedByRow)
             End If
             dsEvaluatedBy.WriteXml(AppPath & "EvaluatedBy.xml")
         End If
@@ -117,7 +117,7 @@ Partial Public Class frmInfringementsTDCS
             cmbEvaluatedBy.Items.Clear()
             If Controller Then cmbEvaluatedByQuick.Items.Clear()
             Dim drEvaluatedBY As DataRow
-            For Each drEvaluatedBY In dsEvaluatedBy.Tables("tblEvaluatedBy").Rows
+            For Each drEvaluatedBY In dsEvaluatedBy.Tables("EvaluatedBy").Rows
                 cmbEvaluatedBy.Items.Add(drEvaluatedBY("EvaluatedBy"))
                 If Controller Then cmbEvaluatedByQuick.Items.Add(drEvaluatedBY("EvaluatedByQuick"))
             Next

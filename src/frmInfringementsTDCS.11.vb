@@ -10,9 +10,9 @@ Partial Public Class frmInfringementsTDCS
 
     ' -1 means no driver is selected; nothing below runs.
     If GetSelectedListIndex(lstDriversEvaluation) = -1 Then Exit Sub
-    ' The item Tag holds the site key and the driver index joined by "_", and is read back as
-    ' Sites(key).Drivers(index).
-    Dim arrIds() As String = Split(lstDriversEvaluation.Items(GetSelectedListIndex(lstDriversEvaluation)).Tag, "_")
+    ' The item Tag holds the site index and the driver index joined by "|", and is read back as
+    ' Sites(index).Drivers(index).
+    Dim arrIds() As String = Split(lstDriversEvaluation.Items(GetSelectedListIndex(lstDriversEvaluation)).Tag, "|")
     If arrIds.Length > 0 Then
 
       ' The status timer stays off while the progress label and bar are in use, and is re-enabled
@@ -30,7 +30,7 @@ Partial Public Class frmInfringementsTDCS
 
       ' refresh pointer
 
-      Me.SelectedDriver = Sites(arrIds(0)).Drivers(CInt(arrIds(1)))
+      Me.SelectedDriver = Sites(CInt(arrIds(0))).Drivers(CInt(arrIds(1)))
 
       ' NumericUpDown needs Minimum <= Maximum. With 5 shifts the range is 1..5 and starts at 1;
       ' with none it is 0..0.
@@ -85,10 +85,10 @@ Partial Public Class frmInfringementsTDCS
           oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).Distance))
           oItem.SubItems.Add(IIf(oDriver.Shifts(i).EvaluatedNext, Translate("yes", ""), Translate("no", "")))
 
-          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivityDuration(Activity.ActivityType.Rest)))
-          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivityDuration(Activity.ActivityType.Passive)))
-          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivityDuration(Activity.ActivityType.Active)))
-          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivityDuration(Activity.ActivityType.Driving)))
+          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivitiesDuration(Activity.ActivityType.Rest)))
+          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivitiesDuration(Activity.ActivityType.Passive)))
+          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivitiesDuration(Activity.ActivityType.Active)))
+          oItem.SubItems.Add(GetTimeString(oDriver.Shifts(i).ActivitiesDuration(Activity.ActivityType.Driving)))
 
           sGrpc = ""
           ' Each infringement becomes one line, "group duration", in the last column.
@@ -178,7 +178,7 @@ Partial Public Class frmInfringementsTDCS
             oItem.SubItems.Add(sInfr)
           End If
 
-          oItem.BackColor = Activity.ActivityColor(.Activities(m).Activity)
+          oItem.BackColor = Activity.ActivityColor(.Activities(m).Type)
 
           Me.lstActivitiesAll.Items.Add(oItem)
 

@@ -353,7 +353,7 @@ Module modInfringements
         For i As Integer = col.Count To 2 Step -1
             ' Rest merges even when the two-driver flags differ. Other types need equal flags.
             If col.Item(i).Type = col.Item(i - 1).Type And (col.Item(i).TwoDrivers = col.Item(i - 1).TwoDrivers Or col.Item(i).Type = Activity.ActivityType.Rest) Then
-                col.Item(i - 1).TimeTo += Activity.GetTimeBetweenActivities(col.Item(i - 1), col.Item(i))
+                col.Item(i - 1).Duration += Activity.GetTimeBetweenActivities(col.Item(i - 1), col.Item(i))
                 col.Item(i - 1).Duration += col.Item(i).Duration
                 ' The driver flags of the removed item are ORed into the kept one.
                 If col.Item(i).Driver1 Then col.Item(i - 1).Driver1 = True
@@ -391,7 +391,7 @@ Module modInfringements
                         typ = Activity.ActivityType.Unknown
                     End If
                 End If
-                Dim A As New Activity(typ, col.Item(i).TimeFrom, col.Item(i).Duration, Activity.GetTimeBetweenActivities(col.Item(i), col.Item(i + 1)))
+                Dim A As New Activity(typ, col.Item(i).EndDate, col.Item(i).EndTime, Activity.GetTimeBetweenActivities(col.Item(i), col.Item(i + 1)))
                 A.TwoDrivers = col.Item(i).TwoDrivers
                 A.ShiftNumber = 0 'Doplneno 10.4. Chyba navyse 60min prestavky, ked vypoklad casu bol zalozeny na zmennych.
                 ' The fourth argument of Collection.Add is After, so the new activity goes between
