@@ -19,12 +19,6 @@ Public Class EvaluationTests
     ' The program started as a user starts it; the catalog holds the week for driver 6 at site 2,
     ' and the wizard has them checked, with the week as the period.
     Private Shared Function Started() As frmInfringementsTDCS
-        ' The event and fault types file comes with the wizard lists; a one-line one until then
-        Dim strEventsFaults As String = IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "dat", "EventsFaults.xml")
-        If Not IO.File.Exists(strEventsFaults) Then
-            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(strEventsFaults))
-            IO.File.WriteAllText(strEventsFaults, "<EventsFaults><EventsFaults><Code>1</Code><Name>Driving without a card</Name></EventsFaults></EventsFaults>")
-        End If
         Using New DialogCloser("frmRegistration", "btnContinueInDemoMode")
             MyProject.Forms.frmInfringements.Show()
             Application.DoEvents()
