@@ -165,7 +165,7 @@ Class Infringement
                 Case Shift.LegislationType.ORDDerivation
                     abbr = "ART. 44(" & InfringementNumber & ")"
             End Select
-            Dim drInfringements() As DataRow = ds.Tables("Infringement").Select("Abbr='" & abbr)
+            Dim drInfringements() As DataRow = ds.Tables("Infringement").Select("Abbr='" & abbr & "'")
             If drInfringements.Length > 0 Then
                 ' Language is used as the column name; a null cell leaves the explanation empty.
                 If Not IsDBNull(drInfringements(0).Item(Language)) Then Explanation = drInfringements(0).Item(Language) 'get description

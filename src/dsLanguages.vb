@@ -24,6 +24,12 @@ Option Explicit On
 '''   TranslateFromTo).
 ''' StringsToTranslate - the texts not found, with the same columns as ordinary columns.
 ''' Legislation - Type and the description in each language (frmLegislation).
+'''
+''' The shipped Languages.xml holds only what the TDCS edition looks up. It names its languages
+''' English and Slovak, not SK: Translate passes text through unchanged for SK, so the start-up
+''' check must fall back to English for the designer's placeholder texts to be replaced. Its
+''' Strings give, for each text as the code has it (EN), the English and Slovak wording as plain
+''' columns. Language\Legislation.xml likewise has Type, English and Slovak.
 ''' </summary>
 Partial Public Class dsLanguages
     Inherits System.Data.DataSet

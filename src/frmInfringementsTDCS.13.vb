@@ -99,9 +99,9 @@ Partial Public Class frmInfringementsTDCS
     End Sub
 
     Private Sub chkShowHelp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowHelp.CheckedChanged
-        ' The setting is stored per user under sAppName, section "Settings", as the text of the
-        ' Boolean.
-        SaveSetting(sAppName, "Settings", "ShowHelp", chkShowHelp.Checked)
+        ' The setting is stored per user under sAppName, section "Options", where LoadSelectedItems
+        ' reads it, as the text of the Boolean.
+        SaveSetting(sAppName, RegKey_ApplicationOptions, "ShowHelp", chkShowHelp.Checked)
         ToolTip1.Active = chkShowHelp.Checked
         lstReports.ShowItemToolTips = chkShowHelp.Checked
     End Sub

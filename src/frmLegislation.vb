@@ -75,8 +75,8 @@ Public Class frmLegislation
         Dim x As Integer = GetSelectedListIndex(Me.lstInfringements)
         Dim num As Integer = -1
 
-        ' Tags with no case, and "13" or an empty tag, leave num at -1, so the filter asks for
-        ' Type=-1.
+        ' "13" or an empty tag leave num at -1, so the filter asks for Type=-1. Any other tag (the
+        ' TDCS rules) uses the item's list position, which is also its Infringement.Type.
         Select Case Me.lstInfringements.Items(x).Tag
             Case "S" : num = 1
             Case "S" : num = 1
@@ -93,6 +93,7 @@ Public Class frmLegislation
             Case "12" : num = 5 '12
             Case "13"
             Case ""
+            Case Else : num = x
         End Select
 
         ' Tag "2" becomes the filter "Type=4"; only the first matching row is read.

@@ -25,204 +25,204 @@ Partial Class frmSettings
 
         chkSettingsUnknownActivityBreak.Checked = CBool(GetSetting( _
                                         REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                        "chkSettingsUnknownActivityBreak.Checked", CStr(False)))
+                                        "DoNotApplySkipUnknownIfTimeReasonable", CStr(False)))
 
         ' GetSetting reads the per-user registry store and returns the default when the key is
         ' missing. A stored value that CDec or CBool cannot parse throws here, and so does a
         ' number outside the control's Minimum and Maximum.
         udSettingsUnknownActivityBreakDuration.Value = CDec(GetSetting( _
                                         REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                        "udSettingsUnknownActivityBreakDuration.Value", _
+                                        "UnknownTimeMax", _
                                             CStr(60)))
 
         optSettingsUnknownActivityBreak.Checked = CBool(GetSetting( _
             REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-            "optSettingsUnknownActivityBreak.Checked", CStr(True)))
+            "SkipUnknownIfTimeReasonable", CStr(True)))
 
         ' Only the first button of each option pair is stored. The second is derived from it, so
         ' exactly one of the pair ends up checked.
         optSettingsUnknownActivityUnknown.Checked = Not optSettingsUnknownActivityBreak.Checked
 
         udSettingsActivityOverlap.Value = CDec(GetSetting( _
-                                            REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                            "udSettingsActivityOverlap.Value", CStr(5)))
+                                            REGISTRY_COMPANY_NAME, "Options", _
+                                            "ActivityOverlapTolerance", CStr(5)))
 
         udSettingsDailyRest.Value = CDec(GetSetting( _
                                             REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                            "udSettingsDailyRest.Value", CStr(8)))
+                                            "SettingsDailyRest", CStr(8)))
 
         chkSettingsDailyRestByUser.Checked = CBool(GetSetting( _
                                             REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                        "chkSettingsDailyRestByUser.Checked", CStr(False)))
+                                        "SettingsDailyRestByUser", CStr(False)))
 
 
         udSettingsWeeklyRest.Value = CDec(GetSetting( _
                                             REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                            "udSettingsWeeklyRest.Value", CStr(24)))
+                                            "SettingsWeeklyRest", CStr(24)))
 
 
         ' When nothing is stored, the database server defaults to this machine's name.
         txtSettingsDBServerName.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtSettingsDBServerName.Text", SystemInformation.ComputerName))
+                                            "DBServerName", SystemInformation.ComputerName))
 
         txtSettingsDBName.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtSettingsDBName.Text", "Tachographs"))
+                                            "DBName", "Tachographs"))
 
         txtSettingsDBLogin.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtSettingsDBLogin.Text", ""))
+                                            "DBLogin", ""))
 
         txtSettingsDBPass.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtSettingsDBPass.Text", ""))
+                                            "DBPass", ""))
 
         udSettingsOptimalWorktimeUsageMinDriving.Value = _
             CDec(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "udSettingsOptimalWorktimeUsageMinDriving.Value", _
+                "SettingsOptimalWorktimeUsageMinDriving", _
                 CStr(8)))
 
         udSettingsOptimalWorktimeUsageMaxBreak.Value = _
             CDec(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "udSettingsOptimalWorktimeUsageMaxBreak.Value", _
+                "SettingsOptimalWorktimeUsageMaxBreak", _
                 CStr(50)))
 
         udSettingsOptimalWorktimeUsageMaxDailyRest.Value = _
             CDec(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "udSettingsOptimalWorktimeUsageMaxDailyRest.Value", _
+                "SettingsOptimalWorktimeUsageMaxDailyRest", _
                 CStr(12)))
 
         udSettingsSpeedCheck.Value = _
             CDec(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "udSettingsSpeedCheck.Value", _
+                "SettingsSpeedCheck", _
                 CStr(90)))
 
         chkSettingsSpeedCheckFromTachograph.Checked = _
             CBool(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "chkSettingsSpeedCheckFromTachograph.Checked", _
+                "SettingsSpeedCheckFromTachograph", _
                 CStr(True)))
 
         txtSettingsInfringementsProtocolText.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtSettingsInfringementsProtocolText.Text", "")
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "SettingsInfringementsProtocol", "")
 
         chkListRefresh.Checked = CBool(GetSetting( _
                                         REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                        "chkListRefresh.Checked", _
+                                        "InfringementsListRefresh", _
                                         CStr(False)))
 
         txtWarningProtocolName.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtWarningProtocolName.Text", "")
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "WarningProtocol1Name", "")
 
         chkWarning1.Checked = CBool(GetSetting( _
                                     REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                    "chkWarning1.Checked", _
+                                    "WarningProtocol1-1Use", _
                                     CStr(False)))
 
         chkWarning2.Checked = CBool(GetSetting( _
                                     REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                    "chkWarning2.Checked", _
+                                    "WarningProtocol1-2Use", _
                                     CStr(False)))
 
         chkWarning3.Checked = CBool(GetSetting( _
                                     REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                    "chkWarning3.Checked", _
+                                    "WarningProtocol1-3Use", _
                                     CStr(False)))
 
         chkWarning4.Checked = CBool(GetSetting( _
                                     REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                    "chkWarning4.Checked", _
+                                    "WarningProtocol1-4Use", _
                                     CStr(False)))
 
         udPoints1.Value = CDec(GetSetting( _
                                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                "udPoints1.Value", _
+                                "WarningProtocol1Points1", _
                                 CStr(10)))
 
         udPoints2.Value = CDec(GetSetting( _
                                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                "udPoints2.Value", _
+                                "WarningProtocol1Points2", _
                                 CStr(20)))
 
         udPoints3.Value = CDec(GetSetting( _
                                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                "udPoints3.Value", _
+                                "WarningProtocol1Points3", _
                                 CStr(30)))
 
         udPoints4.Value = CDec(GetSetting( _
                                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                                "udPoints4.Value", _
+                                "WarningProtocol1Points4", _
                                 CStr(40)))
 
         txtWarning1.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtWarning1.Text", "")
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "WarningProtocol1Warning1Text", "")
 
         txtWarning2.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtWarning2.Text", "")
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "WarningProtocol1Warning2Text", "")
 
         txtWarning3.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtWarning3.Text", "")
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "WarningProtocol1Warning3Text", "")
 
         txtWarning4.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtWarning4.Text", "")
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "WarningProtocol1Warning4Text", "")
 
         ' The default is the box's current text, which was translated above, so an unsaved
         ' free-days text appears in the current language. The translation must stay ahead of this
         ' read.
         txtSettingsFreeDaysText.Text = _
-            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "txtSettingsFreeDaysText.Text", _
+            GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "FreeDaysText", _
             txtSettingsFreeDaysText.Text)
 
         chkSettingsSecurityBreakFromPassive.Checked = _
             CBool(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "chkSettingsSecurityBreakFromPassive.Checked", _
+                "SettingsSecurityBreakFromPassive", _
                 CStr(False)))
 
         chkSettingsSecurityBreakFromActive.Checked = _
             CBool(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "chkSettingsSecurityBreakFromActive.Checked", _
+                "SettingsSecurityBreakFromActive", _
                 CStr(False)))
 
         chkSettingsSecurityBreak2DriversFromPassive.Checked = _
             CBool(GetSetting( _
                 REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                "chkSettingsSecurityBreak2DriversFromPassive.Checked", _
+                "SettingsSecurityBreak2DriversFromPassive", _
                 CStr(True)))
 
         opt6DrivingDays54.Checked = CBool(GetSetting( _
                         REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                        "opt6DrivingDays54.Checked", CStr(True)))
+                        "Settings6DrivingDay.5.4", CStr(True)))
 
         opt6DrivingDays56.Checked = Not opt6DrivingDays54.Checked
 
         udMinParking.Value = CDec( _
                     GetSetting( _
                         REGISTRY_COMPANY_NAME, APPLICATION_NAME, _
-                        "udMinParking.Value", _
+                        "SettingsMinParking", _
                         CStr(12)))
 
         ' The default depends on the edition: Controller falls back to the Infringements site, and
         ' every other edition falls back to TIS Office.
         optSitesTISOffice.Checked = CBool(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "optSitesTISOffice.Checked", Not Controller))
+                                            "SitesTISOffice", Not Controller))
         optSitesInfringements.Checked = Not optSitesTISOffice.Checked
 
         ' Only one button is set here. Checking a radio button clears the other one in the same
         ' container.
-        If CBool(GetSettingAllUsers("SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, "optHardwareKeyLocal.Checked", True)) Then
+        If CBool(GetSettingAllUsers("SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, "HardwareKeyLocal", True)) Then
             optHardwareKeyLocal.Checked = True
         Else : optHardwareKeyServer.Checked = True
         End If
 
-        txtServerName.Text = CStr(GetSettingAllUsers("SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, "txtServerName.Text", ""))
+        txtServerName.Text = CStr(GetSettingAllUsers("SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, "ServerName", ""))
 
         ' The system and hardware IDs are computed on every load rather than read from settings.
         txtSystemID.Text = CStr(SystemID())
@@ -235,9 +235,9 @@ Partial Class frmSettings
         If encryptedSerial <> "" Then txtRegistrationNumber.Text = _
             DecryptString128Bit(encryptedSerial, "ENCRYPTION_KEY_PLACEHOLDER")
 
-        udDoubleMannedFilter.Value = CDec(GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "udDoubleMannedFilter.Value", CStr(10)))
+        udDoubleMannedFilter.Value = CDec(GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "DoubleMannedFilter", CStr(10)))
 
-        udDoubleMannedShiftFilter.Value = CDec(GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "udDoubleMannedShiftFilter.Value", CStr(5)))
+        udDoubleMannedShiftFilter.Value = CDec(GetSetting(REGISTRY_COMPANY_NAME, APPLICATION_NAME, "DoubleMannedShiftFilter", CStr(5)))
 
         ' The Slovak controller tab and its archive setting are used only in that edition. The
         ' archive list is filled only when the source is TDCS; for any other source the archive
@@ -260,36 +260,36 @@ Partial Class frmSettings
 
         txtDBProtocols.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtDBProtocols.Text", _
+                                            "DBProtocols", _
                                             "C:\Protocols"))
 
         txtSettingsTISCompactImport.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtSettingsTISCompactImport.Text", AppPath & "\Import\"))
+                                            "Settings.TISCompactImport", AppPath & "\Import\"))
 
         txtSettingsTISCompactCompanyName.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtSettingsTISCompactCompanyName.Text", "Northwind"))
+                                            "Settings.TISCompactCompanyName", "Northwind"))
 
         optSettingsTISCompactCurrentLanguage.Checked = CBool(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "optSettingsTISCompactCurrentLanguage.Checked", True))
+                                            "Settings.TISCompactCurrentLanguage", True))
         optSettingsTISCompactOtherLanguage.Checked = Not optSettingsTISCompactCurrentLanguage.Checked
 
         ' When no export language is stored, it falls back to the current interface language.
         cmbSettingsTISCompactLanguage.Text = CStr(GetSettingAllUsers( _
                                             "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "cmbSettingsTISCompactLanguage.Text", strLanguage))
+                                            "Settings.TISCompactLanguage", strLanguage))
 
         optTDCSLocal.Checked = CBool(GetSettingAllUsers( _
-                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "optTDCSLocal.Checked", True))
+                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\TDCS", _
+                                            "TDCSServerLocation", True))
 
         optTDCSServer.Checked = Not optTDCSLocal.Checked
 
         txtTDCSLocal.Text = CStr(GetSettingAllUsers( _
-                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtTDCSLocal.Text", _
+                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\TDCS", _
+                                            "TDCSLocalFolder", _
                                             "c:\_DATA_FOR_INFRINGEMENTS"))
 
         If txtTDCSLocal.Text.StartsWith("C") Then
@@ -297,17 +297,17 @@ Partial Class frmSettings
         End If
 
         txtTDCSServerName.Text = CStr(GetSettingAllUsers( _
-                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtTDCSServerName.Text", ""))
+                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\TDCS", _
+                                            "TDCSServerName", ""))
 
         txtTDCSServerFolder.Text = CStr(GetSettingAllUsers( _
-                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "txtTDCSServerFolder.Text", _
+                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\TDCS", _
+                                            "TDCSServerFolder", _
                                             "DATA_FOR_INFRINGEMENTS"))
 
         chkTDCSInfringementsDriversSelection.Checked = CBool(GetSettingAllUsers( _
-                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\" & APPLICATION_NAME, _
-                                            "chkTDCSInfringementsDriversSelection.Checked", True))
+                                            "SOFTWARE\" & REGISTRY_COMPANY_NAME & "\TDCS", _
+                                            "TDCSInfringementsDriversSelection", True))
 
 
         ' Tabs are trimmed after all values are loaded. Removed pages still hold their loaded

@@ -11,10 +11,10 @@ Partial Public Class frmSettings
         ' them.
         Dim fRefreshAndExit As Boolean = False
         ' Checked and Value are stored as their string forms, e.g. True as "True" and 45 as "45".
-        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsUnknownActivityBreak", chkSettingsUnknownActivityBreak.Checked)
-        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsUnknownActivityBreakDuration", udSettingsUnknownActivityBreakDuration.Value)
-        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsUnknownActivityBreakDefaultOptional", optSettingsUnknownActivityBreak.Checked)
-        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsActivityOverlap", udSettingsActivityOverlap.Value)
+        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "DoNotApplySkipUnknownIfTimeReasonable", chkSettingsUnknownActivityBreak.Checked)
+        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "UnknownTimeMax", udSettingsUnknownActivityBreakDuration.Value)
+        SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SkipUnknownIfTimeReasonable", optSettingsUnknownActivityBreak.Checked)
+        SaveSetting(gc_strAppRegistryKey, "Options", "ActivityOverlapTolerance", udSettingsActivityOverlap.Value)
         SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsDailyRest", udSettingsDailyRest.Value)
         SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsDailyRestByUser", chkSettingsDailyRestByUser.Checked)
         SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SettingsWeeklyRest", udSettingsWeeklyRest.Value)
@@ -63,7 +63,7 @@ Partial Public Class frmSettings
         If optTDCSLocal.Checked <> GetSettingAllUsers("Software\Infringements\TDCS", "TDCSServerLocation", True) Then
             fRefresh = True
         ElseIf optTDCSLocal.Checked Then
-            If txtTDCSLocal.Text <> GetSettingAllUsers("Software\Infringements\TDCS", "TDCSLocalFolder", "") Then
+            If txtTDCSLocal.Text <> GetSettingAllUsers("Software\Infringements\TDCS", "TDCSLocalFolder", "c:\_DATA_FOR_INFRINGEMENTS") Then
                 fRefresh = True
             End If
         ElseIf optTDCSServer.Checked Then
@@ -101,9 +101,8 @@ Partial Public Class frmSettings
             frmInfringements.FillSites()
         End If
 
-        ' Language is saved only when it differs and is exactly three characters long. Any other
-        ' length is ignored without a message.
-        If strLanguage <> cmbLanguage.Text And cmbLanguage.Text.Length = 3 Then
+        ' Language is saved only when a language is chosen and it differs from the current one.
+        If strLanguage <> cmbLanguage.Text And cmbLanguage.Text.Length > 0 Then
             SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "Language", cmbLanguage.Text)
             If MsgBox("Le changement ...", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 fRefreshAndExit = True
@@ -111,10 +110,10 @@ Partial Public Class frmSettings
         End If
 
         ' All four database values are written together if any one differs from the stored value.
-        ' The defaults (computer name, "Infringements", empty) count as stored, so entering
+        ' The defaults (computer name, "Tachographs", empty) count as stored, so entering
         ' exactly those on a first save writes nothing and asks nothing.
         If txtSettingsDBServerName.Text <> GetSettingAllUsers("Software\Infringements\Settings", "DBServerName", System.Windows.Forms.SystemInformation.ComputerName) Or _
-            txtSettingsDBName.Text <> GetSettingAllUsers("Software\Infringements\Settings", "DBName", "Infringements") Or _
+            txtSettingsDBName.Text <> GetSettingAllUsers("Software\Infringements\Settings", "DBName", "Tachographs") Or _
             txtSettingsDBLogin.Text <> GetSettingAllUsers("Software\Infringements\Settings", "DBLogin", "") Or _
             txtSettingsDBPass.Text <> GetSettingAllUsers("Software\Infringements\Settings", "DBPass", "") Then
             SaveSettingAllUsers("Software\Infringements\Settings", "DBServerName", txtSettingsDBServerName.Text)
