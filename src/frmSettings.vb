@@ -11,6 +11,7 @@ Partial Public Class frmSettings
         ' them.
         Dim fRefreshAndExit As Boolean = False
         ' Checked and Value are stored as their string forms, e.g. True as "True" and 45 as "45".
+        ' DetectUnknownActivities reads the next three, and Driver the overlap tolerance under Options.
         SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "DoNotApplySkipUnknownIfTimeReasonable", chkSettingsUnknownActivityBreak.Checked)
         SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "UnknownTimeMax", udSettingsUnknownActivityBreakDuration.Value)
         SaveSetting(gc_strAppRegistryKey, gc_strAppRegistrySection, "SkipUnknownIfTimeReasonable", optSettingsUnknownActivityBreak.Checked)
