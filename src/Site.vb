@@ -9,6 +9,8 @@ Public Class Site
     Public Name As String
     Public Drivers As New Collection
     Public Vehicles As New Collection
+    ' Evaluated pages whose warnings frmReport flags; nothing adds pages yet.
+    Public Pages As New Collection
 
     Public Sub New(ByVal SiteID As Integer, ByVal SiteName As String)
 

@@ -111,8 +111,8 @@ Public Class frmReportsDB
         End If
 
         ' Without rep.xml the dataset and cmbReports stay empty.
-        If My.Computer.FileSystem.FileExists(AppPath & "rep.xml") Then
-            Me.ds.ReadXml(AppPath & "rep.xml")
+        If My.Computer.FileSystem.FileExists(AppPath & "\rep.xml") Then
+            Me.ds.ReadXml(AppPath & "\rep.xml")
             Dim row As DataRow
             Dim itemExists As Boolean
             Dim item As String
@@ -149,14 +149,14 @@ Public Class frmReportsDB
 
     ''' <summary>
     ''' Rebuilds lstReports from tblInfringementsReports, joining every active filter with AND and
-    ''' sorting by [Raport].
+    ''' sorting by strReportName.
     ''' </summary>
     Private Sub FillReports()
 
         Me.Cursor = Cursors.WaitCursor
         lstReports.Items.Clear()
 
-        Const sqlSort As String = "[Raport]"
+        Const sqlSort As String = "strReportName"
         Dim sqlFilter As String = ""
 
         If chkMonth.Checked Then
@@ -168,7 +168,7 @@ Public Class frmReportsDB
             If sqlFilter.Length > 0 Then
                 sqlFilter &= " AND "
             End If
-            sqlFilter &= "[Start Date]>='" & dtmStartDate.ToShortDateString & "' AND [Start Date]<='" & dtmEndDate.ToShortDateString & "'"
+            sqlFilter &= "dtmStartDate>='" & dtmStartDate.ToShortDateString & "' AND dtmStartDate<='" & dtmEndDate.ToShortDateString & "'"
         End If
 
         If chkPeriod.Checked Then
@@ -177,18 +177,18 @@ Public Class frmReportsDB
             End If
             ' The three alternatives are joined by OR and wrapped in one outer pair of
             ' parentheses, so an AND added before or after applies to all of them.
-            sqlFilter &= "(([Start Date]>='" & dtpPeriodFrom.Value.ToShortDateString & "' AND [Start Date]<='" & dtpPeriodFrom.Value.ToShortDateString & "' AND " & _
-                          "[End Date]>='" & dtpPeriodTo.Value.ToShortDateString & "'   AND [End Date]<='" & dtpPeriodTo.Value.ToShortDateString & "') OR "
-            sqlFilter &= "([Start Date]<='" & dtpPeriodFrom.Value.ToShortDateString & "' AND " & _
-                          "[End Date]>='" & dtpPeriodTo.Value.ToShortDateString & "') OR "
-            sqlFilter &= "([End Date]>='" & dtpPeriodFrom.Value.ToShortDateString & "' AND " & _
-                          "[End Date]<='" & dtpPeriodTo.Value.ToShortDateString & "'))"
+            sqlFilter &= "((dtmStartDate>='" & dtpPeriodFrom.Value.ToShortDateString & "' AND dtmStartDate<='" & dtpPeriodFrom.Value.ToShortDateString & "' AND " & _
+                          "dtmEndDate>='" & dtpPeriodTo.Value.ToShortDateString & "'   AND dtmEndDate<='" & dtpPeriodTo.Value.ToShortDateString & "') OR "
+            sqlFilter &= "(dtmStartDate<='" & dtpPeriodFrom.Value.ToShortDateString & "' AND " & _
+                          "dtmEndDate>='" & dtpPeriodTo.Value.ToShortDateString & "') OR "
+            sqlFilter &= "(dtmEndDate>='" & dtpPeriodFrom.Value.ToShortDateString & "' AND " & _
+                          "dtmEndDate<='" & dtpPeriodTo.Value.ToShortDateString & "'))"
         End If
         If chkCreatedDate.Checked Then
             If sqlFilter.Length > 0 Then
                 sqlFilter &= " AND "
             End If
-            sqlFilter &= "[Created Date]<='" & dtpCreatedDateTo.Value.ToShortDateString & "' AND [Created Date]>='" & dtpCreatedDateFrom.Value.ToShortDateString & "'"
+            sqlFilter &= "dtmCreatedDate<='" & dtpCreatedDateTo.Value.ToShortDateString & "' AND dtmCreatedDate>='" & dtpCreatedDateFrom.Value.ToShortDateString & "'"
         End If
         If chkReport.Checked Then
             If sqlFilter.Length > 0 Then
@@ -196,7 +196,7 @@ Public Class frmReportsDB
             End If
             ' Doubling single quotes keeps a name containing an apostrophe a valid filter literal,
             ' e.g. a'b becomes 'a''b'.
-            sqlFilter &= "[Raport]='" & cmbReports.Text.Replace("'", "''") & "'"
+            sqlFilter &= "strReportName='" & cmbReports.Text.Replace("'", "''") & "'"
         End If
 
 
@@ -250,11 +250,11 @@ Public Class frmReportsDB
                 For Each row In r
                     ds.Tables("tblInfringementsReports").Rows.Remove(row)
                 Next
-                If My.Computer.FileSystem.FileExists(AppPath & "rep" & item.Tag & "_flt.xml") Then
-                    My.Computer.FileSystem.DeleteFile(AppPath & "rep" & item.Tag & "_flt.xml")
+                If My.Computer.FileSystem.FileExists(AppPath & "\rep" & item.Tag & "_flt.xml") Then
+                    My.Computer.FileSystem.DeleteFile(AppPath & "\rep" & item.Tag & "_flt.xml")
                 End If
             Next
-            Me.ds.WriteXml(AppPath & "rep.xml")
+            Me.ds.WriteXml(AppPath & "\rep.xml")
 
             FillReports()
             Me.Cursor = Cursors.Default
@@ -276,9 +276,9 @@ Public Class frmReportsDB
 
         Me.Cursor = Cursors.WaitCursor
         For Each item As ListViewItem In lstReports.CheckedItems
-            If My.Computer.FileSystem.FileExists(AppPath & "rep" & item.Tag & ".rpt") Then
+            If My.Computer.FileSystem.FileExists(AppPath & "\rep" & item.Tag & ".rpt") Then
                 Dim crRep As CrystalDecisions.CrystalReports.Engine.ReportDocument = New CrystalDecisions.CrystalReports.Engine.ReportDocument
-                crRep.Load(AppPath & "rep" & item.Tag & ".rpt")
+                crRep.Load(AppPath & "\rep" & item.Tag & ".rpt")
 
                 Dim frm As frmReport = New frmReport
                 frm.CrystalReportViewer1.ReportSource = crRep
@@ -287,7 +287,7 @@ Public Class frmReportsDB
                 frm.btnEvaluationDetails.Visible = False
                 frm.Show()
             Else
-                MsgBox(Translate("Raportul impus nu este disponibil.", ""), MsgBoxStyle.Critical, AppPath & "rep" & item.Tag & ".rpt")
+                MsgBox(Translate("Raportul impus nu este disponibil.", ""), MsgBoxStyle.Critical, AppPath & "\rep" & item.Tag & ".rpt")
             End If
 
         Next

@@ -37,8 +37,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public ReadOnly Sections As New ArrayList
     End Class
 
+    Public Class SummaryInfo
+        Public ReportTitle As String = ""
+    End Class
+
     Public Class ReportDocument
         Public ReadOnly ReportDefinition As New ReportDefinition
+        Public ReadOnly SummaryInfo As New SummaryInfo
         Public DataSet As DataSet
 
         Public Sub SetDataSource(ByVal data As DataSet)
@@ -113,19 +118,19 @@ Namespace CrystalDecisions.Windows.Forms
 
         Public Property ShowExportButton As Boolean
             Get
-                Return btnExport.Visible
+                Return btnExport.Available
             End Get
             Set(ByVal value As Boolean)
-                btnExport.Visible = value
+                btnExport.Available = value
             End Set
         End Property
 
         Public Property ShowPrintButton As Boolean
             Get
-                Return btnPrint.Visible
+                Return btnPrint.Available
             End Get
             Set(ByVal value As Boolean)
-                btnPrint.Visible = value
+                btnPrint.Available = value
             End Set
         End Property
 
@@ -155,7 +160,8 @@ Namespace CrystalDecisions.Windows.Forms
             body.Controls.Clear()
             Dim rpt As CrystalReports.Engine.ReportDocument = TryCast(source, CrystalReports.Engine.ReportDocument)
             If rpt Is Nothing Then Exit Sub
-            Dim title As New Label With {.AutoSize = True, .Font = New Font(Font.FontFamily, 12, FontStyle.Bold), .Text = rpt.GetType.Name}
+            Dim title As New Label With {.AutoSize = True, .Font = New Font(Font.FontFamily, 12, FontStyle.Bold), .Text = rpt.SummaryInfo.ReportTitle}
+            If title.Text = "" Then title.Text = rpt.GetType.Name
             body.Controls.Add(title)
             For Each t As CrystalReports.Engine.TextObject In rpt.ReportDefinition.ReportObjects.All
                 body.Controls.Add(New Label With {.AutoSize = True, .Text = t.Text})
