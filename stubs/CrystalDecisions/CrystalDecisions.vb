@@ -54,13 +54,15 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public Sub Load(ByVal path As String)
             DataSet = New DataSet
             DataSet.ReadXml(path, XmlReadMode.ReadSchema)
+            SummaryInfo.ReportTitle = CStr(DataSet.ExtendedProperties("ReportTitle"))
         End Sub
 
-        ''' <summary>Writes the report's data, with its schema, to the file.</summary>
+        ''' <summary>Writes the report's data and title, with the schema, to the file.</summary>
         Public Sub ExportToDisk(ByVal path As String, ByVal overwrite As Boolean)
             If Not overwrite AndAlso IO.File.Exists(path) Then Exit Sub
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(path)))
             If DataSet Is Nothing Then DataSet = New DataSet
+            DataSet.ExtendedProperties("ReportTitle") = SummaryInfo.ReportTitle
             DataSet.WriteXml(path, XmlWriteMode.WriteSchema)
         End Sub
     End Class
@@ -171,7 +173,8 @@ Namespace CrystalDecisions.Windows.Forms
                 body.Controls.Add(New Label With {.AutoSize = True, .Font = New Font(Font, FontStyle.Bold), .Text = table.TableName})
                 Dim grid As New DataGridView With {.ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
                     .DataSource = table, .Width = Math.Max(200, ClientSize.Width - 30), .Height = 60 + 22 * Math.Min(table.Rows.Count, 20),
-                    .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells}
+                    .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells}
+                AddHandler grid.DataBindingComplete, Sub(g, ev) CType(g, DataGridView).AutoResizeColumns()
                 body.Controls.Add(grid)
             Next
         End Sub
