@@ -37,8 +37,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public ReadOnly Sections As New ArrayList
     End Class
 
+    Public Class SummaryInfo
+        Public ReportTitle As String = ""
+    End Class
+
     Public Class ReportDocument
         Public ReadOnly ReportDefinition As New ReportDefinition
+        Public ReadOnly SummaryInfo As New SummaryInfo
         Public DataSet As DataSet
 
         Public Sub SetDataSource(ByVal data As DataSet)
@@ -49,13 +54,15 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public Sub Load(ByVal path As String)
             DataSet = New DataSet
             DataSet.ReadXml(path, XmlReadMode.ReadSchema)
+            SummaryInfo.ReportTitle = CStr(DataSet.ExtendedProperties("ReportTitle"))
         End Sub
 
-        ''' <summary>Writes the report's data, with its schema, to the file.</summary>
+        ''' <summary>Writes the report's data and title, with the schema, to the file.</summary>
         Public Sub ExportToDisk(ByVal path As String, ByVal overwrite As Boolean)
             If Not overwrite AndAlso IO.File.Exists(path) Then Exit Sub
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(IO.Path.GetFullPath(path)))
             If DataSet Is Nothing Then DataSet = New DataSet
+            DataSet.ExtendedProperties("ReportTitle") = SummaryInfo.ReportTitle
             DataSet.WriteXml(path, XmlWriteMode.WriteSchema)
         End Sub
     End Class
@@ -113,19 +120,19 @@ Namespace CrystalDecisions.Windows.Forms
 
         Public Property ShowExportButton As Boolean
             Get
-                Return btnExport.Visible
+                Return btnExport.Available
             End Get
             Set(ByVal value As Boolean)
-                btnExport.Visible = value
+                btnExport.Available = value
             End Set
         End Property
 
         Public Property ShowPrintButton As Boolean
             Get
-                Return btnPrint.Visible
+                Return btnPrint.Available
             End Get
             Set(ByVal value As Boolean)
-                btnPrint.Visible = value
+                btnPrint.Available = value
             End Set
         End Property
 
@@ -155,7 +162,8 @@ Namespace CrystalDecisions.Windows.Forms
             body.Controls.Clear()
             Dim rpt As CrystalReports.Engine.ReportDocument = TryCast(source, CrystalReports.Engine.ReportDocument)
             If rpt Is Nothing Then Exit Sub
-            Dim title As New Label With {.AutoSize = True, .Font = New Font(Font.FontFamily, 12, FontStyle.Bold), .Text = rpt.GetType.Name}
+            Dim title As New Label With {.AutoSize = True, .Font = New Font(Font.FontFamily, 12, FontStyle.Bold), .Text = rpt.SummaryInfo.ReportTitle}
+            If title.Text = "" Then title.Text = rpt.GetType.Name
             body.Controls.Add(title)
             For Each t As CrystalReports.Engine.TextObject In rpt.ReportDefinition.ReportObjects.All
                 body.Controls.Add(New Label With {.AutoSize = True, .Text = t.Text})
@@ -165,7 +173,8 @@ Namespace CrystalDecisions.Windows.Forms
                 body.Controls.Add(New Label With {.AutoSize = True, .Font = New Font(Font, FontStyle.Bold), .Text = table.TableName})
                 Dim grid As New DataGridView With {.ReadOnly = True, .AllowUserToAddRows = False, .AllowUserToDeleteRows = False,
                     .DataSource = table, .Width = Math.Max(200, ClientSize.Width - 30), .Height = 60 + 22 * Math.Min(table.Rows.Count, 20),
-                    .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells}
+                    .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells}
+                AddHandler grid.DataBindingComplete, Sub(g, ev) CType(g, DataGridView).AutoResizeColumns()
                 body.Controls.Add(grid)
             Next
         End Sub
