@@ -35,6 +35,7 @@ Public Class ActivitiesTests
     Public Sub DetectUnknownActivitiesFillsTheGapAsTheSettingsSay(ByVal SkipUnknown As Boolean, ByVal DoNotApplySkip As Boolean, ByVal Gap As Integer, ByVal Expected As Activity.ActivityType)
         SaveSetting("Infringements", "Settings", "SkipUnknownIfTimeReasonable", SkipUnknown)
         SaveSetting("Infringements", "Settings", "DoNotApplySkipUnknownIfTimeReasonable", DoNotApplySkip)
+        SaveSetting("Infringements", "Settings", "UnknownTimeMax", 60)
         Try
             Dim col As New Collection
             col.Add(Act(Activity.ActivityType.Driving, #11/30/2026 11:00:00 PM#, 120))
@@ -50,6 +51,7 @@ Public Class ActivitiesTests
         Finally
             DeleteSetting("Infringements", "Settings", "SkipUnknownIfTimeReasonable")
             DeleteSetting("Infringements", "Settings", "DoNotApplySkipUnknownIfTimeReasonable")
+            DeleteSetting("Infringements", "Settings", "UnknownTimeMax")
         End Try
     End Sub
 End Class

@@ -12,10 +12,7 @@ Public Class ReportsTests
     ''' </summary>
     Private Shared Function EvaluatedSites() As Collection
         If dsLanguage Is Nothing Then dsLanguage = New dsLanguages
-        ' New Driver throws on this branch (its NIGHTSTART setting is read with an empty key), so the
-        ' driver is made without its constructor and given the collections the reports read.
-        Dim drv As Driver = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(Driver))
-        drv.Name = "Novak" : drv.Activities = New Collection : drv.Shifts = New Collection : drv.Infringements = New Collection
+        Dim drv As New Driver(1, "Novak")
         drv.CheckFrom = DateSerial(2024, 3, 4) : drv.CheckTo = DateSerial(2024, 3, 6)
         Dim acts() As Activity = {
             New Activity(Activity.ActivityType.Driving, DateSerial(2024, 3, 3), 360, 60),
@@ -78,13 +75,18 @@ Public Class ReportsTests
     <Fact>
     Public Sub CheckedReportsOpenInFrmReportsWithASecondLanguageCopy()
         Sites = EvaluatedSites()
-        If dsLanguage.Tables("Strings").Select("EN='Driver'").Length = 0 Then dsLanguage.Tables("Strings").Rows.Add(Nothing, "Driver", Nothing, "Řidič")
+        ' The shipped texts, as the program loads them at start, with a Slovak name for one column
+        dsLanguage = New DataSet
+        dsLanguage.ReadXml(System.Windows.Forms.Application.StartupPath & "\Languages.xml", XmlReadMode.ReadSchema)
+        Dim rowDriver As DataRow = dsLanguage.Tables("Strings").NewRow
+        rowDriver("EN") = "Driver" : rowDriver("English") = "Driver" : rowDriver("SK") = "Vodič" : rowDriver("Slovak") = "Vodič"
+        dsLanguage.Tables("Strings").Rows.Add(rowDriver)
         Dim frm As frmInfringementsTDCS = MyProject.Forms.frmInfringementsTDCS
         For Each item As ListViewItem In frm.lstReports.Items
             item.Checked = Array.IndexOf({"RInfringements", "RDetail", "RDailyActivities", "RGPS"}, item.Tag) >= 0
         Next
-        If Not frm.cmbReportsAdditionalLanguage.Items.Contains("CZ") Then frm.cmbReportsAdditionalLanguage.Items.Add("CZ")
-        frm.cmbReportsAdditionalLanguage.SelectedItem = "CZ"
+        If Not frm.cmbReportsAdditionalLanguage.Items.Contains("Slovak") Then frm.cmbReportsAdditionalLanguage.Items.Add("Slovak")
+        frm.cmbReportsAdditionalLanguage.SelectedItem = "Slovak"
         frm.chkReportsAdditionalLanguage.Checked = True
         frm.ShowCheckedReports()
         Application.DoEvents()
@@ -96,8 +98,8 @@ Public Class ReportsTests
             Assert.Equal(6, children.Length)
             For Each child As frmReport In children
                 Dim rpt As ReportDocument = child.CrystalReportViewer1.ReportSource
-                Dim blnCopy As Boolean = child.Text.EndsWith("(CZ)")
-                Assert.Equal(If(blnCopy, "Řidič", "Driver"), rpt.DataSet.Tables(0).Columns(0).ColumnName)
+                Dim blnCopy As Boolean = child.Text.EndsWith("(Slovak)")
+                Assert.Equal(If(blnCopy, "Vodič", "Driver"), rpt.DataSet.Tables(0).Columns(0).ColumnName)
                 Assert.False(child.CrystalReportViewer1.ShowExportButton Or child.CrystalReportViewer1.ShowPrintButton)
             Next
             Dim counts() As Integer = Array.ConvertAll(children, Function(c) CType(CType(c, frmReport).CrystalReportViewer1.ReportSource, ReportDocument).DataSet.Tables(0).Rows.Count)
