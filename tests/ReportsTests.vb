@@ -11,7 +11,7 @@ Public Class ReportsTests
     ''' daily rest over the night, the 6th free, and two infringements (rules 0 and 3).
     ''' </summary>
     Private Shared Function EvaluatedSites() As Collection
-        If dsLanguage Is Nothing Then dsLanguage = New dsLanguages
+        LanguageTests.LoadShippedTexts("English")
         Dim drv As New Driver(1, "Novak")
         drv.CheckFrom = DateSerial(2024, 3, 4) : drv.CheckTo = DateSerial(2024, 3, 6)
         Dim acts() As Activity = {
@@ -75,9 +75,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub CheckedReportsOpenInFrmReportsWithASecondLanguageCopy()
         Sites = EvaluatedSites()
-        ' The shipped texts, as the program loads them at start, with a Slovak name for one column
-        dsLanguage = New DataSet
-        dsLanguage.ReadXml(System.Windows.Forms.Application.StartupPath & "\Languages.xml", XmlReadMode.ReadSchema)
+        ' A Slovak name for one column
         Dim rowDriver As DataRow = dsLanguage.Tables("Strings").NewRow
         rowDriver("EN") = "Driver" : rowDriver("English") = "Driver" : rowDriver("SK") = "Vodič" : rowDriver("Slovak") = "Vodič"
         dsLanguage.Tables("Strings").Rows.Add(rowDriver)
@@ -116,7 +114,7 @@ Public Class ReportsTests
     <InlineData("Month", "Monthly A")>
     <InlineData("Period", "Monthly B")>
     Public Sub ReportsDatabaseFilters(ByVal Filter As String, ByVal Expected As String)
-        If dsLanguage Is Nothing Then dsLanguage = New dsLanguages
+        LanguageTests.LoadShippedTexts("English")
         Dim ds As New dsReports
         Dim t As DataTable = ds.Tables("tblInfringementsReports")
         t.Rows.Add(Nothing, "Monthly A", DateSerial(2024, 3, 1), DateSerial(2024, 3, 31), DateSerial(2024, 4, 1), "1", "N1", Nothing, True)
