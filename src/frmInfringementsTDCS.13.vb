@@ -53,14 +53,14 @@ Partial Public Class frmInfringementsTDCS
         If GetSelectedListIndex(lstShiftsTotal) = -1 Or GetSelectedListIndex(lstShiftsTotal) = lstShiftsTotal.Items.Count - 1 Then
 
         Else
-            ' Only shifts with at least one limit open the legislation form. Limits(1) is the
-            ' first limit, and its Index is used as the row in lstInfringements.
-            If SelectedDriver.Shifts(GetSelectedListIndex(lstShiftsTotal) + 1).Limits.Count > 0 Then
+            ' Only shifts with at least one infringement open the legislation form. The type of the
+            ' first infringement is used as the row in lstInfringements.
+            If SelectedDriver.Shifts(GetSelectedListIndex(lstShiftsTotal) + 1).Infringements.Count > 0 Then
                 ' Each double-click opens a new legislation window owned by this form. The row is
                 ' selected after Show.
                 Dim NewInfringements As New frmLegislation
                 NewInfringements.Show(Me)
-                NewInfringements.lstInfringements.Items(SelectedDriver.Shifts(GetSelectedListIndex(lstShiftsTotal) + 1).Limits(1).Index).Selected = True
+                NewInfringements.lstInfringements.Items(SelectedDriver.Shifts(GetSelectedListIndex(lstShiftsTotal) + 1).Infringements(1).Type).Selected = True
             End If
         End If
     End Sub
@@ -202,10 +202,10 @@ Partial Public Class frmInfringementsTDCS
 
         Else
             ' Row i of lstActivitiesAll maps to activity i + 1.
-            If SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Limits.Count > 0 Then
+            If SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Infringements.Count > 0 Then
                 Dim NewInfringements As New frmLegislation
                 NewInfringements.Show(Me)
-                NewInfringements.lstInfringements.Items(SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Limits(1).Index).Selected = True
+                NewInfringements.lstInfringements.Items(SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Infringements(1).Type).Selected = True
             End If
         End If
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class frmInfringementsTDCS
         ' Row i of lstActivitiesAll maps to activity i + 1. The shift selector follows the
         ' selected activity.
         If GetSelectedListIndex(lstActivitiesAll) > -1 Then
-            If SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Limits > 0 Then udShift.Value = SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Shift
+            If SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).Infringements.Count > 0 Then udShift.Value = SelectedDriver.Activities(GetSelectedListIndex(lstActivitiesAll) + 1).ShiftNumber
         End If
     End Sub
 
@@ -224,10 +224,10 @@ Partial Public Class frmInfringementsTDCS
         Else
             ' Within the current shift, the activity is found through the selected row's Tag, not
             ' its position.
-            If SelectedDriver.Shifts(udShift.Value).Activity(lstActivities.Items(GetSelectedListIndex(lstActivities)).Tag).Limits.Count > 0 Then
+            If SelectedDriver.Shifts(udShift.Value).Activities(lstActivities.Items(GetSelectedListIndex(lstActivities)).Tag).Infringements.Count > 0 Then
                 Dim NewInfringements As New frmLegislation
                 NewInfringements.Show(Me)
-                NewInfringements.lstInfringements.Items(SelectedDriver.Shifts(udShift.Value).Activity(lstActivities.Items(GetSelectedListIndex(lstActivities)).Tag).Limits(1).Index).Selected = True
+                NewInfringements.lstInfringements.Items(SelectedDriver.Shifts(udShift.Value).Activities(lstActivities.Items(GetSelectedListIndex(lstActivities)).Tag).Infringements(1).Type).Selected = True
             End If
         End If
     End Sub
