@@ -71,7 +71,9 @@ CREATE TABLE Driver_Activity (
 CREATE INDEX IX_Driver_Activity ON Driver_Activity (DriverID, StartTime);
 
 -- Vehicles. KeyNo: vehicle identification number; CardValidFrom / CardX: validity dates of the
--- vehicle unit, shown in the vehicles list like the drivers' card dates.
+-- vehicle unit, shown in the vehicles list like the drivers' card dates. The other columns are
+-- the vehicle unit's data, named as in glDs' vehicles table: tyre size, the speed limit set in
+-- the unit (MaxRychlost, km/h), the tachograph, its motion sensor, calibration and workshop.
 CREATE TABLE Vehicle (
     VehicleID int IDENTITY(1,1) NOT NULL PRIMARY KEY,
     RegNumber nvarchar(20) NOT NULL,
@@ -80,7 +82,24 @@ CREATE TABLE Vehicle (
     ConsideredCar bit NOT NULL DEFAULT 1,
     CompanyID int NULL,
     CardValidFrom datetime NULL,
-    CardX datetime NULL
+    CardX datetime NULL,
+    RozmerPneu nvarchar(20) NULL,
+    MaxRychlost int NULL,
+    VyrobcaTachografu nvarchar(100) NULL,
+    VyrobcaAdresa nvarchar(200) NULL,
+    TypTachografu nvarchar(50) NULL,
+    SerioveCisloTachografu nvarchar(50) NULL,
+    VerziaSoftwaru nvarchar(20) NULL,
+    DatumInstalacieSoftwaru datetime NULL,
+    DatumVyrobyTachografu datetime NULL,
+    CisloSchvaleniaTachografu nvarchar(50) NULL,
+    SerioveCisloSenzora nvarchar(50) NULL,
+    CisloSchvaleniaSenzora nvarchar(50) NULL,
+    DatumSparovania datetime NULL,
+    PoslenaKalibracia datetime NULL,
+    NazovDielne nvarchar(100) NULL,
+    AdresaDielne nvarchar(200) NULL,
+    KrajinaRegistracie nvarchar(50) NULL
 );
 
 -- A vehicle's activities (same codes as Driver_Activity), with the driver and the site;
@@ -96,6 +115,30 @@ CREATE TABLE Vehicle_Activity (
     CurrentIncidentID int NULL
 );
 CREATE INDEX IX_Vehicle_Activity ON Vehicle_Activity (VehicleID, StartTime);
+
+-- The vehicle unit's position records (glDs' tVehAct): RID the VehicleID, DAT the time, KM the
+-- odometer, VLOC the GPS position ('latitude longitude', degrees), LOC the location's text (NULL
+-- where the place has no name yet), DRV the DriverID of the driver.
+CREATE TABLE tVehAct (
+    RID int NOT NULL,
+    DAT datetime NOT NULL,
+    KM int NOT NULL,
+    VLOC nvarchar(40) NULL,
+    LOC nvarchar(100) NULL,
+    DRV int NULL
+);
+CREATE INDEX IX_tVehAct ON tVehAct (RID, DAT);
+
+-- The vehicle unit's speed, one sample a minute while the vehicle drives (glDs' tSpeed): RID the
+-- VehicleID, DATUM the day, HOD and MIN the hour and minute, r the speed in km/h.
+CREATE TABLE tSpeed (
+    RID int NOT NULL,
+    DATUM datetime NOT NULL,
+    HOD int NOT NULL,
+    MIN int NOT NULL,
+    r int NOT NULL
+);
+CREATE INDEX IX_tSpeed ON tSpeed (RID, DATUM);
 
 -- Incidents and the drivers' infringements recorded on them.
 CREATE TABLE Incident (
