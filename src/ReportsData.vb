@@ -43,6 +43,23 @@ Module ReportsData
                 t = NewTable(Tag, "Driver", "Date", "Activities")
             Case "RFreeDays"
                 t = NewTable(Tag, "Driver", "Date", "Day")
+            Case "SpeedProfile"
+                t = NewTable(Tag, "Driver", "Vehicle", "Date", "Time", "Speed", "Speed limit")
+            Case "RSpeeding"
+                t = NewTable(Tag, "Driver", "Vehicle", "Speed limit", "Count", "Start", "Duration", "Maximum speed", "Average speed")
+            Case "RSpeedGraph"
+                t = NewTable(Tag, "Driver", "Vehicle", "Date", "Driving", "Work", "Maximum speed", "Average speed", "Speed by hour")
+            Case "RVehicleData"
+                ' The columns of glDs' vehicles table, in its order
+                t = NewTable(Tag, "VIN", "Vehicle", "Site", "First record", "Last record", "Tyre size", "Speed limit", "Tachograph manufacturer", "Manufacturer address", _
+                             "Tachograph type", "Tachograph serial number", "Software version", "Software installed", "Tachograph manufactured", "Tachograph approval number", _
+                             "Sensor serial number", "Sensor approval number", "Sensor paired", "Last calibration", "Workshop", "Workshop address", "Registration country")
+            Case "RKmCheck"
+                t = NewTable(Tag, "Vehicle", "Date", "Odometer start", "Odometer end", "Distance", "GPS distance", "Difference")
+            Case "RImmobilization"
+                t = NewTable(Tag, "Vehicle", "Start", "End", "Duration", "Odometer", "Location", "Driver")
+            Case "RGPS", "RGpsLiteral"
+                t = NewTable(Tag, "Vehicle", "Time", "GPS", "Location", "Odometer", "Driver")
             Case Else
                 Return Nothing
         End Select
@@ -136,6 +153,85 @@ Module ReportsData
                                 t.Rows.Add(drv.Name, d.ToShortDateString, Format(d, "dddd"))
                             End If
                         Next
+                    Case "SpeedProfile"
+                        For Each B As SpeedBlock In drv.SpeedProfile
+                            t.Rows.Add(drv.Name, B.Vehicle, B.StartDate.ToShortDateString, GetTimeString(B.StartTime), B.MaximumSpeed, B.CheckSpeed)
+                        Next
+                    Case "RSpeeding"
+                        ' Per limit (0: sudden speed drops) its count, duration, maximum and average, then its episodes
+                        Dim colLimits As New List(Of Integer)
+                        For Each B As SpeedBlock In drv.OverSpeeds
+                            If Not colLimits.Contains(B.CheckSpeed) Then colLimits.Add(B.CheckSpeed)
+                        Next
+                        For Each intLimit As Integer In colLimits
+                            Dim strLimit As String = IIf(intLimit = 0, Translate("Sudden speed drop", ""), intLimit)
+                            t.Rows.Add(drv.Name, "", strLimit, drv.OverSpeedCount(intLimit), "", GetTimeString(drv.OverSpeedDuration(intLimit)), drv.OverSpeedMaximum(intLimit), drv.OverSpeedAverage(intLimit))
+                            For Each B As SpeedBlock In drv.OverSpeeds
+                                If B.CheckSpeed = intLimit Then t.Rows.Add(drv.Name, B.Vehicle, strLimit, "", DateTimeText(B.StartDate, B.StartTime), GetTimeString(B.Duration), B.MaximumSpeed, B.AverageSpeed)
+                            Next
+                        Next
+                        If drv.OverSpeeds.Count > 0 Then t.Rows.Add(drv.Name, "", Translate("Totals", ""), drv.OverSpeeds.Count, "", GetTimeString(drv.OverSpeedsDuration))
+                    Case "RSpeedGraph"
+                        ' Per day and vehicle: the driving and work with it, and the speeds of that driving
+                        For Each d As Date In days.Keys
+                            Dim dicWork As New Dictionary(Of String, Integer()), dicSpeeds As New Dictionary(Of String, List(Of Driver.DetailSpeed))
+                            For Each p As DayPart In days(d)
+                                If p.Act.Vehicle <> "" And (p.Act.Type = Activity.ActivityType.Driving Or p.Act.Type = Activity.ActivityType.Active) Then
+                                    If Not dicWork.ContainsKey(p.Act.Vehicle) Then dicWork.Add(p.Act.Vehicle, {0, 0}) : dicSpeeds.Add(p.Act.Vehicle, New List(Of Driver.DetailSpeed))
+                                    dicWork(p.Act.Vehicle)(1) += p.Minutes
+                                    If p.Act.Type = Activity.ActivityType.Driving Then
+                                        dicWork(p.Act.Vehicle)(0) += p.Minutes
+                                        For Each sp As Driver.DetailSpeed In drv.DetailedSpeeds
+                                            Dim intMinute As Integer = sp.SpeedHour * 60 + sp.SpeedMinute
+                                            If sp.SpeedDate = d And intMinute >= p.Start And intMinute < p.Start + p.Minutes Then dicSpeeds(p.Act.Vehicle).Add(sp)
+                                        Next
+                                    End If
+                                End If
+                            Next
+                            For Each strVehicle As String In dicWork.Keys
+                                Dim r As DataRow = t.Rows.Add(drv.Name, strVehicle, d.ToShortDateString, GetTimeString(dicWork(strVehicle)(0)), GetTimeString(dicWork(strVehicle)(1)))
+                                If dicSpeeds(strVehicle).Count > 0 Then SpeedColumns(r, dicSpeeds(strVehicle))
+                            Next
+                        Next
+                End Select
+            Next
+
+            For Each V As glDs.vehiclesRow In objSite.Vehicles
+                Dim colRecords As New List(Of glDs.tVehActRow)
+                For Each R As glDs.tVehActRow In VehicleRecords
+                    If R.VEH = V.VRN Then colRecords.Add(R)
+                Next
+                Select Case Tag
+                    Case "RVehicleData"
+                        t.Rows.Add(V.ItemArray)
+                    Case "RKmCheck"
+                        ' Per day: the odometer's distance against the distance between the GPS positions
+                        Dim i As Integer = 0
+                        Do While i < colRecords.Count
+                            Dim j As Integer = i, dblGPS As Double = 0
+                            Do While j + 1 < colRecords.Count AndAlso colRecords(j + 1).DAT.Date = colRecords(i).DAT.Date
+                                dblGPS += GPSDistance(colRecords(j).VLOC, colRecords(j + 1).VLOC)
+                                j += 1
+                            Loop
+                            Dim intDistance As Integer = CInt(colRecords(j).KM) - CInt(colRecords(i).KM)
+                            t.Rows.Add(V.VRN, colRecords(i).DAT.ToShortDateString, colRecords(i).KM, colRecords(j).KM, intDistance, Math.Round(dblGPS), intDistance - Math.Round(dblGPS))
+                            i = j + 1
+                        Loop
+                    Case "RImmobilization"
+                        ' The vehicle stood (the odometer did not move) for a day or more
+                        For i As Integer = 1 To colRecords.Count - 1
+                            Dim intMinutes As Integer = DateDiff(DateInterval.Minute, colRecords(i - 1).DAT, colRecords(i).DAT)
+                            If colRecords(i).KM = colRecords(i - 1).KM And intMinutes >= 1440 Then
+                                With colRecords(i - 1)
+                                    t.Rows.Add(V.VRN, DateTimeText(.DAT.Date, GetTime(.DAT)), DateTimeText(colRecords(i).DAT.Date, GetTime(colRecords(i).DAT)), GetTimeString(intMinutes), .KM, IIf(.LOC <> "", .LOC, .VLOC), Trim(.FNM & " " & .LNM))
+                                End With
+                            End If
+                        Next
+                    Case "RGPS", "RGpsLiteral"
+                        ' GPS locations: the places without a name, to be named; GPS addresses: those with one
+                        For Each R As glDs.tVehActRow In colRecords
+                            If (R.LOC = "") = (Tag = "RGPS") Then t.Rows.Add(V.VRN, DateTimeText(R.DAT.Date, GetTime(R.DAT)), R.VLOC, R.LOC, R.KM, Trim(R.FNM & " " & R.LNM))
+                        Next
                 End Select
             Next
         Next
@@ -196,6 +292,34 @@ Module ReportsData
             Loop
         Next
         Return days
+    End Function
+
+    ''' <summary>The maximum and average speed of the samples, and the average of each hour, e.g. "06 h 72, 07 h 84".</summary>
+    Private Sub SpeedColumns(ByVal r As DataRow, ByVal Speeds As List(Of Driver.DetailSpeed))
+        Dim intMaximum As Integer = 0, intTotal As Integer = 0, strHours As String = ""
+        Dim dicHours As New SortedDictionary(Of Integer, List(Of Integer))
+        For Each sp As Driver.DetailSpeed In Speeds
+            intMaximum = Math.Max(intMaximum, sp.Speed)
+            intTotal += sp.Speed
+            If Not dicHours.ContainsKey(sp.SpeedHour) Then dicHours.Add(sp.SpeedHour, New List(Of Integer))
+            dicHours(sp.SpeedHour).Add(sp.Speed)
+        Next
+        For Each intHour As Integer In dicHours.Keys
+            If strHours <> "" Then strHours &= ", "
+            strHours &= Format(intHour, "00") & " h " & Math.Round(dicHours(intHour).Average)
+        Next
+        r(5) = intMaximum
+        r(6) = Math.Round(intTotal / Speeds.Count)
+        r(7) = strHours
+    End Sub
+
+    ''' <summary>Kilometres between two GPS positions ("latitude longitude", degrees) on the great circle.</summary>
+    Private Function GPSDistance(ByVal strFrom As String, ByVal strTo As String) As Double
+        If strFrom = "" Or strTo = "" Then Return 0
+        Dim dblFrom() As Double = Array.ConvertAll(Split(strFrom, " "), Function(x) Double.Parse(x, Globalization.CultureInfo.InvariantCulture) * Math.PI / 180)
+        Dim dblTo() As Double = Array.ConvertAll(Split(strTo, " "), Function(x) Double.Parse(x, Globalization.CultureInfo.InvariantCulture) * Math.PI / 180)
+        Dim a As Double = Math.Sin((dblTo(0) - dblFrom(0)) / 2) ^ 2 + Math.Cos(dblFrom(0)) * Math.Cos(dblTo(0)) * Math.Sin((dblTo(1) - dblFrom(1)) / 2) ^ 2
+        Return 2 * 6371 * Math.Asin(Math.Sqrt(a))
     End Function
 
     Private Function TypeMinutes(ByVal Parts As List(Of DayPart), ByVal Type As Activity.ActivityType) As Integer

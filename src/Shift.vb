@@ -382,7 +382,17 @@ Public Class Shift
         C.StartTime = StartTime
         For Each A As Activity In Activities
             C.Activities.Add(A)
+            If C.Vehicle = "" And A.Vehicle <> "" Then C.Vehicle = A.Vehicle
         Next
+        ' The vehicle's odometer and place at the chart's start and end, from its position records
+        Dim datStart As Date = StartDate.AddMinutes(StartTime), datEnd As Date = C.EndDate.AddMinutes(C.EndTime)
+        For Each R As glDs.tVehActRow In VehicleRecords
+            If R.VEH = C.Vehicle And R.DAT <= datEnd Then
+                If R.DAT <= datStart Or C.StartOdo = "" Then C.StartOdo = R.KM : C.StartLocation = IIf(R.LOC <> "", R.LOC, R.VLOC)
+                C.FinalOdo = R.KM : C.FinalLocation = IIf(R.LOC <> "", R.LOC, R.VLOC)
+            End If
+        Next
+        If C.StartOdo <> "" Then C.Distance = C.FinalOdo - C.StartOdo
         Return C
     End Function
 

@@ -139,16 +139,16 @@ Partial Public Class frmEvaluationDetails
             For i As Integer = 1 To DriverSpeed.SpeedProfile.Count
                 ' Records whose date and time do not parse are skipped, which keeps alHours and
                 ' alSpeeds the same length.
-                If IsDate(DriverSpeed.SpeedProfile.Item(i).SpeedDate & " " & GetTimeString(DriverSpeed.SpeedProfile.Item(i).SpeedTime)) Then
+                If IsDate(DriverSpeed.SpeedProfile.Item(i).StartDate & " " & GetTimeString(DriverSpeed.SpeedProfile.Item(i).StartTime)) Then
                     'Time to arraytime
-                    arrTime = MyCDate(DriverSpeed.SpeedProfile.Item(i).SpeedDate & " " & GetTimeString(DriverSpeed.SpeedProfile.Item(i).SpeedTime))
+                    arrTime = MyCDate(DriverSpeed.SpeedProfile.Item(i).StartDate & " " & GetTimeString(DriverSpeed.SpeedProfile.Item(i).StartTime))
                     alHours.Add(arrTime)
-                    alSpeeds.Add(DriverSpeed.SpeedProfile.Item(i).SpeedKph)
-                    ' Only speeds strictly above MaxSpeed are marked, and only while the checkbox
+                    alSpeeds.Add(DriverSpeed.SpeedProfile.Item(i).MaximumSpeed)
+                    ' Only speeds strictly above CheckSpeed (the limit) are marked, and only while the checkbox
                     ' is ticked, so toggling it needs a redraw.
-                    If chkHighlightOverspeed.Checked And (DriverSpeed.SpeedProfile.Item(i).SpeedKph > DriverSpeed.SpeedProfile.Item(i).MaxSpeed) Then
+                    If chkHighlightOverspeed.Checked And (DriverSpeed.SpeedProfile.Item(i).MaximumSpeed > DriverSpeed.SpeedProfile.Item(i).CheckSpeed) Then
                         alHoursOver.Add(arrTime)
-                        alSpeedsOver.Add(DriverSpeed.SpeedProfile.Item(i).SpeedKph)
+                        alSpeedsOver.Add(DriverSpeed.SpeedProfile.Item(i).MaximumSpeed)
                     End If
                 End If
             Next

@@ -43,6 +43,8 @@ Partial Public Class frmInfringementsTDCS
                     Case "RDailyDrivers" : frm.Type = frmReport.ReportType.DetailsShiftsTotal
                     Case "RFreeDays" : frm.Type = frmReport.ReportType.DetailsFreeDays
                     Case "RVehicles" : frm.Type = frmReport.ReportType.VehiclesSummary
+                    Case "SpeedProfile", "RSpeeding" : frm.Type = frmReport.ReportType.OverSpeeds
+                    Case "RKmCheck" : frm.Type = frmReport.ReportType.DetailsKmCheck
                     Case Else : frm.Type = frmReport.ReportType.DetailsActivities
                 End Select
                 frm.CrystalReportViewer1.ShowGroupTreeButton = False

@@ -111,8 +111,8 @@ Partial Public Class frmInfringementsTDCS
 
         ' Runs on ticks and unticks alike, so each speed group box is shown only while its report
         ' is ticked.
-        gpbSpeed.Visible = ListViewItemChecked(lstReports, "Infringement_Detail_Speed")
-        gpbDetailSpeed.Visible = ListViewItemChecked(lstReports, "Infringement_Detail_Speed2")
+        gpbSpeed.Visible = ListViewItemChecked(lstReports, "RSpeeding")
+        gpbDetailSpeed.Visible = ListViewItemChecked(lstReports, "SpeedProfile")
 
     End Sub
 
