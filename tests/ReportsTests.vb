@@ -81,7 +81,7 @@ Public Class ReportsTests
         dsLanguage.Tables("Strings").Rows.Add(rowDriver)
         Dim frm As frmInfringementsTDCS = MyProject.Forms.frmInfringementsTDCS
         For Each item As ListViewItem In frm.lstReports.Items
-            item.Checked = Array.IndexOf({"RInfringements", "RDetail", "RDailyActivities", "RGPS"}, item.Tag) >= 0
+            item.Checked = Array.IndexOf({"RInfringements", "RDetail", "RDailyActivities", "RBigReports"}, item.Tag) >= 0
         Next
         If Not frm.cmbReportsAdditionalLanguage.Items.Contains("Slovak") Then frm.cmbReportsAdditionalLanguage.Items.Add("Slovak")
         frm.cmbReportsAdditionalLanguage.SelectedItem = "Slovak"

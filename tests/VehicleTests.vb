@@ -63,6 +63,9 @@ Public Class VehicleTests
         For Each item As ListViewItem In frm.lstReports.Items
             item.Checked = Array.IndexOf(Tags, item.Tag) >= 0
         Next
+        ' Report windows of earlier runs go first
+        MyProject.Forms.frmReports.Dispose()
+        frm.chkReportsAdditionalLanguage.Checked = False
         frm.btnCreateReports.PerformClick()
         Application.DoEvents()
         Dim dicRows As New Dictionary(Of String, String())
