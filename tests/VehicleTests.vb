@@ -58,7 +58,7 @@ Public Class VehicleTests
         cmd.ExecuteNonQuery()
     End Sub
 
-    ' Checks the reports, presses Create reports and gives each report window's rows by title
+    ' Checks the reports, presses Create reports and gives each report window's rows by its tag
     Private Shared Function CreateReports(ByVal frm As frmInfringementsTDCS, ByVal ParamArray Tags() As String) As Dictionary(Of String, String())
         For Each item As ListViewItem In frm.lstReports.Items
             item.Checked = Array.IndexOf(Tags, item.Tag) >= 0
@@ -72,7 +72,7 @@ Public Class VehicleTests
         Using reports As frmReports = MyProject.Forms.frmReports
             For Each child As frmReport In reports.MdiChildren
                 Dim t As DataTable = CType(child.CrystalReportViewer1.ReportSource, ReportDocument).DataSet.Tables(0)
-                dicRows.Add(child.Text, Array.ConvertAll(t.Select, Function(r) String.Join("|", r.ItemArray)))
+                dicRows.Add(t.TableName, Array.ConvertAll(t.Select, Function(r) String.Join("|", r.ItemArray)))
             Next
         End Using
         Return dicRows
@@ -92,11 +92,11 @@ Public Class VehicleTests
             Dim dicRows As Dictionary(Of String, String()) = CreateReports(frm, "SpeedProfile", "RSpeeding")
 
             Dim strDay As String = #12/1/2026#.ToShortDateString
-            Assert.Equal(60, dicRows("Speed profile").Length)
-            Assert.Equal("Lukáš Baláž|TV-801|" & strDay & "|06:10|95|90", dicRows("Speed profile")(10))
+            Assert.Equal(60, dicRows("SpeedProfile").Length)
+            Assert.Equal("Lukáš Baláž|TV-801|" & strDay & "|06:10|95|90", dicRows("SpeedProfile")(10))
             Assert.Equal({"Lukáš Baláž||90|1||00:05|95|95", "Lukáš Baláž|TV-801|90||" & strDay & " 06:10|00:05|95|95",
                           "Lukáš Baláž||Sudden speed drop|1||00:25|85|85", "Lukáš Baláž|TV-801|Sudden speed drop||" & strDay & " 06:21|00:25|85|0",
-                          "Lukáš Baláž||Totals|2||00:30||"}, dicRows("Speeding"))
+                          "Lukáš Baláž||Totals|2||00:30||"}, dicRows("RSpeeding"))
 
             ' The evaluation tab marks the speed chart of a driver with over-speeds
             frm.lstDriversEvaluation.Items(0).Selected = True
@@ -114,13 +114,13 @@ Public Class VehicleTests
             Dim dicRows As Dictionary(Of String, String()) = CreateReports(frm, "RVehicleData", "RSpeedGraph", "RKmCheck", "RImmobilization")
 
             Dim strFrom As String = #12/1/2026#.ToShortDateString, strTo As String = #12/3/2026#.ToShortDateString
-            Dim strVehicle() As String = Split(dicRows("Vehicle data")(0), "|")
+            Dim strVehicle() As String = Split(dicRows("RVehicleData")(0), "|")
             Assert.Equal({"VIN801", "TV-801", "Košice", #12/1/2026 6:00:00 AM#.ToString, #12/3/2026 8:00:00 AM#.ToString, "", "90", "", "", "Unit 2"}, strVehicle.Take(10).ToArray)
             Assert.Equal(#3/1/2026#.ToShortDateString, strVehicle(18))
-            Assert.Equal({"Lukáš Baláž|TV-801|" & strFrom & "|01:00|01:00|95|48|06 h 48"}, dicRows("Speed and work graphs"))
+            Assert.Equal({"Lukáš Baláž|TV-801|" & strFrom & "|01:00|01:00|95|48|06 h 48"}, dicRows("RSpeedGraph"))
             ' 40 km on the odometer, 60 km between the GPS positions
-            Assert.Equal({"TV-801|" & strFrom & "|1000|1040|40|60|-20", "TV-801|" & strTo & "|1040|1040|0|0|0"}, dicRows("Distance check"))
-            Assert.Equal({"TV-801|" & strFrom & " 07:00|" & strTo & " 08:00|49:00|1040|48.00000 17.80000|Lukáš Baláž"}, dicRows("Vehicle immobilization"))
+            Assert.Equal({"TV-801|" & strFrom & "|1000|1040|40|60|-20", "TV-801|" & strTo & "|1040|1040|0|0|0"}, dicRows("RKmCheck"))
+            Assert.Equal({"TV-801|" & strFrom & " 07:00|" & strTo & " 08:00|49:00|1040|48.00000 17.80000|Lukáš Baláž"}, dicRows("RImmobilization"))
         Finally
             frm.Close()
         End Try
@@ -135,8 +135,8 @@ Public Class VehicleTests
 
             Dim strFrom As String = #12/1/2026#.ToShortDateString
             Assert.Equal(2, dicRows.Count)
-            Assert.Equal({"TV-801|" & strFrom & " 07:00|48.00000 17.80000||1040|Lukáš Baláž"}, dicRows("GPS locations"))
-            Assert.Equal({"TV-801|" & strFrom & " 06:00|48.00000 17.00000|Depot|1000|Lukáš Baláž", "TV-801|" & #12/3/2026#.ToShortDateString & " 08:00|48.00000 17.80000|Trnava|1040|"}, dicRows("GPS addresses"))
+            Assert.Equal({"TV-801|" & strFrom & " 07:00|48.00000 17.80000||1040|Lukáš Baláž"}, dicRows("RGPS"))
+            Assert.Equal({"TV-801|" & strFrom & " 06:00|48.00000 17.00000|Depot|1000|Lukáš Baláž", "TV-801|" & #12/3/2026#.ToShortDateString & " 08:00|48.00000 17.80000|Trnava|1040|"}, dicRows("RGpsLiteral"))
         Finally
             frm.Close()
         End Try
