@@ -179,13 +179,16 @@ Module ReportsData
                                 If p.Act.Vehicle <> "" And (p.Act.Type = Activity.ActivityType.Driving Or p.Act.Type = Activity.ActivityType.Active) Then
                                     If Not dicWork.ContainsKey(p.Act.Vehicle) Then dicWork.Add(p.Act.Vehicle, {0, 0}) : dicSpeeds.Add(p.Act.Vehicle, New List(Of Driver.DetailSpeed))
                                     dicWork(p.Act.Vehicle)(1) += p.Minutes
-                                    If p.Act.Type = Activity.ActivityType.Driving Then
-                                        dicWork(p.Act.Vehicle)(0) += p.Minutes
-                                        For Each sp As Driver.DetailSpeed In drv.DetailedSpeeds
-                                            Dim intMinute As Integer = sp.SpeedHour * 60 + sp.SpeedMinute
-                                            If sp.SpeedDate = d And intMinute >= p.Start And intMinute < p.Start + p.Minutes Then dicSpeeds(p.Act.Vehicle).Add(sp)
-                                        Next
-                                    End If
+                                    If p.Act.Type = Activity.ActivityType.Driving Then dicWork(p.Act.Vehicle)(0) += p.Minutes
+                                End If
+                            Next
+                            ' Each speed of the day goes to the vehicle of the driving it falls in
+                            For Each sp As Driver.DetailSpeed In drv.DetailedSpeeds
+                                If sp.SpeedDate = d Then
+                                    Dim intMinute As Integer = sp.SpeedHour * 60 + sp.SpeedMinute
+                                    For Each p As DayPart In days(d)
+                                        If p.Act.Type = Activity.ActivityType.Driving And p.Act.Vehicle <> "" And intMinute >= p.Start And intMinute < p.Start + p.Minutes Then dicSpeeds(p.Act.Vehicle).Add(sp) : Exit For
+                                    Next
                                 End If
                             Next
                             For Each strVehicle As String In dicWork.Keys
