@@ -17,21 +17,21 @@ Public Class VehicleTests
             Application.DoEvents()
         End Using
         Dim frm As frmInfringementsTDCS = MyProject.Forms.frmInfringementsTDCS
-        Exec("DELETE FROM Driver_Activity")
-        Exec("DELETE FROM tSpeed")
-        Exec("DELETE FROM tVehAct")
-        Exec("DELETE FROM Vehicle WHERE VehicleID = 801")
-        Exec("DELETE FROM Vehicle_Activity WHERE VehicleID = 801")
-        Exec("DELETE FROM Driver WHERE DriverID = 6")
-        Exec("INSERT INTO Driver (DriverID, Forename, Surname) VALUES (6, 'Lukáš', 'Baláž')")
-        Exec("INSERT INTO Vehicle (VehicleID, RegNumber, KeyNo, MaxRychlost, TypTachografu, PoslenaKalibracia) VALUES (801, 'TV-801', 'VIN801', 90, 'Unit 2', @p0)", #3/1/2026#)
-        Exec("INSERT INTO Vehicle_Activity (VehicleID, SiteID, CurrentSiteID, StartTime, Duration, Activity, DriverID) VALUES (801, 2, 2, @p0, 60, '1', 6)", #12/1/2026 6:00:00 AM#)
-        Exec("INSERT INTO Driver_Activity (DriverID, SiteID, StartTime, Duration, Activity, RegNumber) VALUES (6, 2, @p0, 60, '1', 'TV-801'), (6, 2, @p1, 2820, '6', NULL)", #12/1/2026 6:00:00 AM#, #12/1/2026 7:00:00 AM#)
+        WizardTests.Exec("DELETE FROM Driver_Activity")
+        WizardTests.Exec("DELETE FROM tSpeed")
+        WizardTests.Exec("DELETE FROM tVehAct")
+        WizardTests.Exec("DELETE FROM Vehicle WHERE VehicleID = 801")
+        WizardTests.Exec("DELETE FROM Vehicle_Activity WHERE VehicleID = 801")
+        WizardTests.Exec("DELETE FROM Driver WHERE DriverID = 6")
+        WizardTests.Exec("INSERT INTO Driver (DriverID, Forename, Surname) VALUES (6, 'Lukáš', 'Baláž')")
+        WizardTests.Exec("INSERT INTO Vehicle (VehicleID, RegNumber, KeyNo, MaxRychlost, TypTachografu, PoslenaKalibracia) VALUES (801, 'TV-801', 'VIN801', 90, 'Unit 2', @p0)", #3/1/2026#)
+        WizardTests.Exec("INSERT INTO Vehicle_Activity (VehicleID, SiteID, CurrentSiteID, StartTime, Duration, Activity, DriverID) VALUES (801, 2, 2, @p0, 60, '1', 6)", #12/1/2026 6:00:00 AM#)
+        WizardTests.Exec("INSERT INTO Driver_Activity (DriverID, SiteID, StartTime, Duration, Activity, RegNumber) VALUES (6, 2, @p0, 60, '1', 'TV-801'), (6, 2, @p1, 2820, '6', NULL)", #12/1/2026 6:00:00 AM#, #12/1/2026 7:00:00 AM#)
         For intMinute As Integer = 0 To 59
             Dim intSpeed As Integer = If(intMinute < 10, 80, If(intMinute < 15, 95, If(intMinute < 21, 85, If(intMinute < 46, 0, 80))))
-            Exec("INSERT INTO tSpeed (RID, DATUM, HOD, MIN, r) VALUES (801, @p0, @p1, @p2, @p3)", #12/1/2026#, 6 + intMinute \ 60, intMinute Mod 60, intSpeed)
+            WizardTests.Exec("INSERT INTO tSpeed (RID, DATUM, HOD, MIN, r) VALUES (801, @p0, @p1, @p2, @p3)", #12/1/2026#, 6 + intMinute \ 60, intMinute Mod 60, intSpeed)
         Next
-        Exec("INSERT INTO tVehAct (RID, DAT, KM, VLOC, LOC, DRV) VALUES (801, @p0, 1000, '48.00000 17.00000', 'Depot', 6), (801, @p1, 1040, '48.00000 17.80000', NULL, 6), (801, @p2, 1040, '48.00000 17.80000', 'Trnava', NULL)",
+        WizardTests.Exec("INSERT INTO tVehAct (RID, DAT, KM, VLOC, LOC, DRV) VALUES (801, @p0, 1000, '48.00000 17.00000', 'Depot', 6), (801, @p1, 1040, '48.00000 17.80000', NULL, 6), (801, @p2, 1040, '48.00000 17.80000', 'Trnava', NULL)",
              #12/1/2026 6:00:00 AM#, #12/1/2026 7:00:00 AM#, #12/3/2026 8:00:00 AM#)
 
         frm.lstSites.Items.Clear()
@@ -46,17 +46,6 @@ Public Class VehicleTests
         ListSelectAll(frm.lstInfringements)
         Return frm
     End Function
-
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
-        Dim cmd As Common.DbCommand = GetCommand(sql, cnDB)
-        For i As Integer = 0 To values.Length - 1
-            Dim p As Common.DbParameter = cmd.CreateParameter
-            p.ParameterName = "@p" & i
-            p.Value = values(i)
-            cmd.Parameters.Add(p)
-        Next
-        cmd.ExecuteNonQuery()
-    End Sub
 
     ' Checks the reports, presses Create reports and gives each report window's rows by its tag
     Private Shared Function CreateReports(ByVal frm As frmInfringementsTDCS, ByVal ParamArray Tags() As String) As Dictionary(Of String, String())

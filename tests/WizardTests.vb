@@ -20,7 +20,7 @@ Public Class WizardTests
         Return frm
     End Function
 
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+    Friend Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
         Dim cmd As Common.DbCommand = GetCommand(sql, cnDB)
         For i As Integer = 0 To values.Length - 1
             Dim p As Common.DbParameter = cmd.CreateParameter
