@@ -74,6 +74,8 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub CheckedReportsOpenInFrmReportsWithASecondLanguageCopy()
+        ' Report windows that earlier tests' Create reports left open go first
+        MyProject.Forms.frmReports.Dispose()
         Sites = EvaluatedSites()
         ' A Slovak name for one column
         Dim rowDriver As DataRow = dsLanguage.Tables("Strings").NewRow

@@ -16,9 +16,10 @@ trap 'kill $server 2>/dev/null; rm -rf "$work"' EXIT
 sleep 2
 
 status=0
-# The runner goes beside the tests, so that Application.StartupPath is the program's folder.
+# The runner goes beside the tests, so that Application.StartupPath is the program's folder. The
+# tests run in the runner's own domain: unloading a test domain sometimes hangs Mono's timer thread.
 cp "$runner"/xunit.* tests/bin/Debug/net48/
-xvfb-run -a mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Infringements.Tests.dll -parallel none -noshadow -xml "$work/results.xml" || status=$?
+xvfb-run -a mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Infringements.Tests.dll -parallel none -noshadow -noappdomain -xml "$work/results.xml" || status=$?
 python3 - "$work/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find('assembly')
