@@ -106,19 +106,14 @@ Module modEvaluation
         Next
         ' A driver goes to the first checked site he has activities at.
         For Each liDriver As ListViewItem In lstDrivers.CheckedItems
-            For Each S As Site In Sites
-                Dim cmd As Object = GetCommand("SELECT COUNT(*) FROM Driver_Activity WHERE DriverID = @DriverID AND SiteID = @SiteID", cnDB)
-                cmd.Parameters.AddWithValue("@DriverID", liDriver.Tag)
-                cmd.Parameters.AddWithValue("@SiteID", S.ID)
-                If cmd.ExecuteScalar > 0 Then
-                    Dim D As New Driver(liDriver.Tag, liDriver.Text)
-                    D.Site = S
-                    D.CheckFrom = datFrom.Date
-                    D.CheckTo = datTo.Date
-                    S.Drivers.Add(D)
-                    Exit For
-                End If
-            Next
+            Dim S As Site = FirstSiteWithActivities("Driver_Activity", "DriverID", liDriver.Tag)
+            If S IsNot Nothing Then
+                Dim D As New Driver(liDriver.Tag, liDriver.Text)
+                D.Site = S
+                D.CheckFrom = datFrom.Date
+                D.CheckTo = datTo.Date
+                S.Drivers.Add(D)
+            End If
         Next
 
         ' Two steps per driver: reading with shifts, then the rules
@@ -202,19 +197,28 @@ Module modEvaluation
         For Each liVehicle As ListViewItem In lstVehicles.CheckedItems
             ' The tag is "VehicleID : CurrentSiteID"
             Dim intVehicleID As Integer = Split(liVehicle.Tag, ":")(0)
-            For Each S As Site In Sites
-                Dim cmd As Object = GetCommand("SELECT COUNT(*) FROM Vehicle_Activity WHERE VehicleID = @VehicleID AND SiteID = @SiteID", cnDB)
-                cmd.Parameters.AddWithValue("@VehicleID", intVehicleID)
-                cmd.Parameters.AddWithValue("@SiteID", S.ID)
-                If cmd.ExecuteScalar > 0 Then
-                    Dim V As glDs.vehiclesRow = LoadVehicle(tblVehicles, intVehicleID, S.Name, datFrom.Date, datTo.Date.AddDays(1))
-                    S.Vehicles.Add(V)
-                    LoadSpeeds(V, intVehicleID, datFrom.Date, datTo.Date, datProfileFrom.Date, datProfileTo.Date, intMinimumOverspeed, intImmediateSpeed, intImmediateSpeedTime)
-                    Exit For
-                End If
-            Next
+            Dim S As Site = FirstSiteWithActivities("Vehicle_Activity", "VehicleID", intVehicleID)
+            If S IsNot Nothing Then
+                Dim V As glDs.vehiclesRow = LoadVehicle(tblVehicles, intVehicleID, S.Name, datFrom.Date, datTo.Date.AddDays(1))
+                S.Vehicles.Add(V)
+                LoadSpeeds(V, intVehicleID, datFrom.Date, datTo.Date, datProfileFrom.Date, datProfileTo.Date, intMinimumOverspeed, intImmediateSpeed, intImmediateSpeedTime)
+            End If
         Next
     End Sub
+
+    ''' <summary>
+    ''' The first checked site the driver or vehicle has activities at (strTable's rows with its ID
+    ''' in strIDColumn), or Nothing.
+    ''' </summary>
+    Private Function FirstSiteWithActivities(ByVal strTable As String, ByVal strIDColumn As String, ByVal ID As Object) As Site
+        For Each S As Site In Sites
+            Dim cmd As Object = GetCommand("SELECT COUNT(*) FROM " & strTable & " WHERE " & strIDColumn & " = @ID AND SiteID = @SiteID", cnDB)
+            cmd.Parameters.AddWithValue("@ID", ID)
+            cmd.Parameters.AddWithValue("@SiteID", S.ID)
+            If cmd.ExecuteScalar > 0 Then Return S
+        Next
+        Return Nothing
+    End Function
 
     Private Function LoadVehicle(ByVal tblVehicles As glDs.vehiclesDataTable, ByVal intVehicleID As Integer, ByVal strSite As String, ByVal datFrom As Date, ByVal datTo As Date) As glDs.vehiclesRow
         Dim cmd As Object = GetCommand("SELECT * FROM Vehicle WHERE VehicleID = @VehicleID", cnDB)
