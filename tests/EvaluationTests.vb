@@ -19,21 +19,13 @@ Public Class EvaluationTests
     ' The program started as a user starts it; the catalog holds the week for driver 6 at site 2,
     ' and the wizard has them checked, with the week as the period.
     Private Shared Function Started() As frmInfringementsTDCS
-        Using New DialogCloser("frmRegistration", "btnContinueInDemoMode")
-            MyProject.Forms.frmInfringements.Show()
-            Application.DoEvents()
-        End Using
-        Dim frm As frmInfringementsTDCS = MyProject.Forms.frmInfringementsTDCS
-        GetCommand("DELETE FROM Driver_Activity", cnDB).ExecuteNonQuery()
+        Dim frm As frmInfringementsTDCS = WizardTests.OpenProgram()
+        WizardTests.Exec("DELETE FROM Driver_Activity")
         CheckWeek(frm.lstSites, frm.lstDrivers, frm.dtpPeriodIndividualFrom, frm.dtpPeriodIndividualTo)
         frm.optPeriodIndividual.Checked = True
         ListSelectAll(frm.lstInfringements)
         For Each P As PlannedActivity In PlannedActivity.Days(Week)
-            Dim cmd As Object = GetCommand("INSERT INTO Driver_Activity (DriverID, SiteID, StartTime, Duration, Activity) VALUES (6, 2, @StartTime, @Duration, @Activity)", cnDB)
-            cmd.Parameters.AddWithValue("@StartTime", P.Start)
-            cmd.Parameters.AddWithValue("@Duration", P.Minutes)
-            cmd.Parameters.AddWithValue("@Activity", P.Code)
-            cmd.ExecuteNonQuery()
+            WizardTests.Exec("INSERT INTO Driver_Activity (DriverID, SiteID, StartTime, Duration, Activity) VALUES (6, 2, @p0, @p1, @p2)", P.Start, P.Minutes, P.Code)
         Next
         Return frm
     End Function

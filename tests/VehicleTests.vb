@@ -12,11 +12,7 @@ Public Class VehicleTests
     ' minutes at 0, and 80 again. Positions: 06:00 at the depot, 07:00 about 60 km east with the
     ' odometer 40 km on and no name, and still there on 3.12. at 08:00 (named).
     Private Shared Function Started() As frmInfringementsTDCS
-        Using New DialogCloser("frmRegistration", "btnContinueInDemoMode")
-            MyProject.Forms.frmInfringements.Show()
-            Application.DoEvents()
-        End Using
-        Dim frm As frmInfringementsTDCS = MyProject.Forms.frmInfringementsTDCS
+        Dim frm As frmInfringementsTDCS = WizardTests.OpenProgram()
         WizardTests.Exec("DELETE FROM Driver_Activity")
         WizardTests.Exec("DELETE FROM tSpeed")
         WizardTests.Exec("DELETE FROM tVehAct")

@@ -9,12 +9,16 @@ Public Class WizardTests
     Private Shared blnRows As Boolean
 
     ' Opens the program as a user does; the registration dialog is answered with demo mode.
-    Private Shared Function OpenWizard() As frmInfringementsTDCS
+    Friend Shared Function OpenProgram() As frmInfringementsTDCS
         Using New DialogCloser("frmRegistration", "btnContinueInDemoMode")
             MyProject.Forms.frmInfringements.Show()
             Application.DoEvents()
         End Using
-        Dim frm As frmInfringementsTDCS = MyProject.Forms.frmInfringementsTDCS
+        Return MyProject.Forms.frmInfringementsTDCS
+    End Function
+
+    Private Shared Function OpenWizard() As frmInfringementsTDCS
+        Dim frm As frmInfringementsTDCS = OpenProgram()
         If Not blnRows Then AddRows()
         frm.FillSites()
         Return frm
