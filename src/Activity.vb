@@ -328,6 +328,8 @@ Public Class Activity
                 intTmp = Me.EndTime - 22 * 60
             ElseIf Me.EndTime <= 6 * 60 Then
                 intTmp = 120 + Me.EndTime
+            ElseIf Me.StartDate <> EndDate Then
+                intTmp = 120 + 6 * 60
             End If
             Return intTmp
         End Get
@@ -375,9 +377,9 @@ Public Class Activity
             Dim strTmp As String = ""
             For i As Integer = 1 To Me.ActivityParts.Count
                 If Language = "" Then
-                    strTmp &= Me.ActivityParts(i).Name & " [" & GetTimeString(Me.ActivityParts(i).Duration) & "], "
+                    strTmp &= Me.ActivityParts(i).TextAbbr & " [" & GetTimeString(Me.ActivityParts(i).Duration) & "], "
                 Else
-                    strTmp &= TranslateFromTo(Me.ActivityParts(i).Name, strLanguage, Language, "") & " [" & GetTimeString(Me.ActivityParts(i).Duration) & "]" & vbNewLine
+                    strTmp &= TranslateFromTo(Me.ActivityParts(i).TextAbbr, strLanguage, Language, "") & " [" & GetTimeString(Me.ActivityParts(i).Duration) & "]" & vbNewLine
                 End If
             Next
             Return strTmp

@@ -27,6 +27,18 @@ Public Class ActivitiesTests
         Assert.True(col.Item(1).TwoDrivers And col.Item(1).Driver2)
     End Sub
 
+    ' Night is 22:00 to 06:00, on the start day and on the next.
+    <Theory>
+    <InlineData(1380, 480, 420)>
+    <InlineData(1200, 660, 480)>
+    <InlineData(600, 240, 0)>
+    Public Sub DurationNightCountsTheMinutesFrom22To6(ByVal StartTime As Integer, ByVal Minutes As Integer, ByVal Night As Integer)
+        Dim A As Activity = Act(Activity.ActivityType.Rest, #11/30/2026#.AddMinutes(StartTime), Minutes)
+
+        Assert.Equal(Night, A.DurationNight)
+        Assert.Equal(Minutes - Night, A.DurationDay)
+    End Sub
+
     <Theory>
     <InlineData(True, False, 45, Activity.ActivityType.Rest)>
     <InlineData(False, False, 45, Activity.ActivityType.Unknown)>
