@@ -42,11 +42,11 @@ Partial Public Class Driver
             If Activities(i).ActivityType = Activity.ActivityType.Rest Then
                 ' Rests in last week add owed compensation; rests this week subtract theirs, so
                 ' compensation taken now offsets what is owed.
-                If Activities(i).Start >= _date And Activities(i).Start <= _date1 Then
+                If Activities(i).Start >= _date And Activities(i).Start < _date1.AddDays(1) Then
                     If Activities(i).DailyRestCompensation > 0 And Activities(i).ActivityPartType(Activity.ActivityPartType.WeeklyRest) = 0 Then
                         total += Activities(i).DailyRestCompensation
                     End If
-                ElseIf Activities(i).Start > _date1 And Activities(i).Start <= Today Then
+                ElseIf Activities(i).Start >= _date1.AddDays(1) And Activities(i).Start < Today.AddDays(1) Then
                     total -= Activities(i).DailyRestCompensation
                 End If
             End If
@@ -65,14 +65,14 @@ Partial Public Class Driver
 
         For i As Integer = 1 To Activities.Count
             If Activities(i).ActivityType = Activity.ActivityType.Rest Then
-                If Activities(i).Start >= _date And Activities(i).Start <= _date1 Then
+                If Activities(i).Start >= _date And Activities(i).Start < _date1.AddDays(1) Then
                     If Activities(i).WeeklyRestCompensation > 0 And Activities(i).ActivityPartType(Activity.ActivityPartType.WeeklyRest) > 0 Then
                         total += Activities(i).WeeklyRestCompensation
                     End If
                     ' The reduction applies to every rest in the window, even when no compensation
                     ' was added for it.
                     total -= Activities(i).WeeklyRestCompensationReduction
-                ElseIf Activities(i).Start > _date1 And Activities(i).Start <= Today Then
+                ElseIf Activities(i).Start >= _date1.AddDays(1) And Activities(i).Start < Today.AddDays(1) Then
                     total -= Activities(i).WeeklyRestCompensation
                 End If
             End If
@@ -89,12 +89,12 @@ Partial Public Class Driver
 
         For i As Integer = 1 To Activities.Count
             If Activities(i).ActivityType = Activity.ActivityType.Rest Then
-                If Activities(i).Start >= StartWk And Activities(i).Start <= EndWk Then
+                If Activities(i).Start >= StartWk And Activities(i).Start < EndWk.AddDays(1) Then
                     If Activities(i).WeeklyRestCompensation > 0 And Activities(i).ActivityPartType(Activity.ActivityPartType.WeeklyRest) > 0 Then
                         total += Activities(i).WeeklyRestCompensation
                     End If
                     total -= Activities(i).WeeklyRestCompensationReduction
-                ElseIf Activities(i).Start > EndWk And Activities(i).Start <= Today Then
+                ElseIf Activities(i).Start >= EndWk.AddDays(1) And Activities(i).Start < Today.AddDays(1) Then
                     total -= Activities(i).WeeklyRestCompensation
                 End If
             End If
@@ -112,7 +112,7 @@ Partial Public Class Driver
 
 
         For i As Integer = 1 To Activities.Count
-            If Activities(i).Start >= _date And Activities(i).Start <= Today Then
+            If Activities(i).Start >= _date And Activities(i).Start < Today.AddDays(1) Then
                 If Activities(i).ActivityPartType(Activity.ActivityPartType.DailyRest) > 0 Then
                     ' Counts rests from 540 up to but not including 660 that were not doubled.
                     If Activities(i).Duration >= 540 And Activities(i).Duration < 660 And Activities(i).WasDoubled = False Then total += 1
@@ -128,7 +128,7 @@ Partial Public Class Driver
         Dim _date As Date = Today.AddDays(-1 * (DatePart(DateInterval.Weekday, Today, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) - 1))
         total = False
         For i As Integer = 1 To Activities.Count
-            If Activities(i).Start >= _date And Activities(i).Start <= Today Then
+            If Activities(i).Start >= _date And Activities(i).Start < Today.AddDays(1) Then
                 If Activities(i).ActivityPartType(Activity.ActivityPartType.WeeklyRest) > 0 Then
                     returnTrue = True
                     Exit For
