@@ -44,8 +44,8 @@ Partial Public Class Driver
             Next
             ' Averages each matching block's peak speed, not the speed over time. "/" divides as
             ' Double, so peaks of 57 and 60 give 58.5, which Math.Round takes to 58 (ties go to
-            ' the even number). If OverSpeedCount is 0, the quotient is NaN or infinity and the
-            ' Integer conversion throws.
+            ' the even number). If OverSpeedCount is 0, the average is 0.
+            If OverSpeedCount(Speed) = 0 Then Return 0
             avespeed = Math.Round(Math.Round(total / OverSpeedCount(Speed), 0))
             Return avespeed
         End Get
