@@ -11,13 +11,13 @@ Partial Public Class Driver
 
         ' Find end of weekly rest - must finish by end of week
         datStartOfWeek = datWeek.AddDays(-(DatePart(DateInterval.Weekday, datWeek, FirstDayOfWeek.Monday, FirstWeekOfYear.Jan1) - 1))
-        datEndOfWeek = datStartOfWeek.AddDays(6)
+        datEndOfWeek = datStartOfWeek.AddDays(7)
 
         For j As Integer = 1 To Activities.Count
             Dim datAct As Date = MyCDate(Activities(j).StartDate.ToShortDateString & " " & GetTimeString(Activities(j).StartTime))
-            ' An activity starting exactly at datStartOfWeek is excluded; the window ends at the
-            ' start of Sunday.
-            If (datAct > datStartOfWeek) And (datAct <= datEndOfWeek) Then
+            ' An activity starting exactly at datStartOfWeek is included; the window ends at the
+            ' start of the following Monday.
+            If (datAct >= datStartOfWeek) And (datAct < datEndOfWeek) Then
                 If Activities(j).Type = Activity.ActivityType.Rest Then
                     Dim intLen As Integer = Activities(j).PartDuration(Activity.ActivityPartType.WeeklyRest)
 
@@ -26,7 +26,7 @@ Partial Public Class Driver
                         intLength = intLen
                     End If
                 End If
-            ElseIf datAct > datEndOfWeek Then
+            ElseIf datAct >= datEndOfWeek Then
                 ' Leaving at the first later activity assumes Activities are in start-time order.
                 Exit For
             End If
