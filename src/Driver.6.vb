@@ -56,7 +56,7 @@ Partial Public Class Driver
                     intDurationAcum = 0
                     For intDay = 1 To Shifts(m).Activities.Count
                         If Shifts(m).Activities(intDay).Type = Activity.ActivityType.Driving Then
-                            If intDurationAcum < intMaxDuration Then
+                            If intDurationAcum <= intMaxDuration Then
                                 If intDurationAcum + Shifts(m).Activities(intDay).Duration > intMaxDuration Then 'Infringement
                                     d = Shifts(m).Activities(intDay).StartDate
                                     ' This is the time of day at which the running total reaches
@@ -169,10 +169,10 @@ Partial Public Class Driver
                             intContinuousDurationAcum = 0
                         End If
 
-                        If intContinuousDurationAcum < intMaxDuration Then
+                        If intContinuousDurationAcum <= intMaxDuration Then
                             If intContinuousDurationAcum + Activities(i).Duration > intMaxDuration Then
                                 d = Activities(i).StartDate
-                                intStartTime = Activities(i).StartTime + Activities(i).Duration + intContinuousDurationAcum - intMaxDuration
+                                intStartTime = Activities(i).StartTime + intMaxDuration - intContinuousDurationAcum
                                 While intStartTime > 1440
                                     intStartTime -= 1440
                                     d = d.AddDays(1)
@@ -251,10 +251,10 @@ Partial Public Class Driver
                             intDurationAcum = 0
                         End If
 
-                        If intDurationAcum + intPreviousWeekAcum < intMaxDuration Then
+                        If intDurationAcum + intPreviousWeekAcum <= intMaxDuration Then
                             If intDurationAcum + intPreviousWeekAcum + Activities(i).Duration > intMaxDuration Then
                                 d = Activities(i).StartDate
-                                intStartTime = Activities(i).StartTime + Activities(i).Duration + intDurationAcum + intPreviousWeekAcum - intMaxDuration
+                                intStartTime = Activities(i).StartTime + intMaxDuration - intDurationAcum - intPreviousWeekAcum
                                 While intStartTime > 1440
                                     intStartTime -= 1440
                                     d = d.AddDays(1)
@@ -1110,7 +1110,7 @@ Partial Public Class Driver
                                 If intPeriodAcum / 16 > intMaxDuration Then
                                     Infringement = New Infringement()
                                     Infringement.Type = intInfringementType
-                                    Infringement.Duration = intPeriodAcum - intMaxDuration
+                                    Infringement.Duration = intPeriodAcum - 16 * intMaxDuration
                                     Infringement.StartDate = startPeriodDate
                                     Infringement.StartTime = 0
                                     Infringement.Description = Translate("Average weekly working time greater than 48h over 4 months", "")

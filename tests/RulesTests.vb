@@ -119,14 +119,17 @@ Public Class RulesTests
         Assert.Equal(If(Excess = 0, New List(Of Integer), New List(Of Integer)({Excess})), Found(D, BreaksSequences))
     End Sub
 
-    ' Days from Monday with the given driving, the last 150 minutes or less after 45-minute breaks
+    ' Days from Monday with the given driving, the last 150 minutes or less after 45-minute breaks;
+    ' "+m" drives m minutes more after a 15-minute break.
     <Theory>
     <InlineData("660", "Greater than 10h per working day")>
+    <InlineData("600+60", "Greater than 10h per working day")>
     <InlineData("600 600 600", "Greater than 9h per working day")>
     Public Sub DailyDrivingIs9HoursOr10HoursTwiceAWeek(ByVal Driving As String, ByVal Description As String)
         Dim Plans As New List(Of String)
         For Each Minutes As String In Driving.Split(" "c)
-            Plans.Add(#11/30/2026#.AddDays(Plans.Count).ToString("yyyy-MM-dd") & " 06:00 1/150 6/45 1/150 6/45 1/150 6/45 1/" & (CInt(Minutes) - 450))
+            Dim Parts() As String = Minutes.Split("+"c)
+            Plans.Add(#11/30/2026#.AddDays(Plans.Count).ToString("yyyy-MM-dd") & " 06:00 1/150 6/45 1/150 6/45 1/150 6/45 1/" & (CInt(Parts(0)) - 450) & If(Parts.Length > 1, " 6/15 1/" & Parts(1), ""))
         Next
         Dim D As Driver = Evaluated(PlannedActivity.Days(Plans.ToArray), TotalWorkTime)
 
@@ -188,6 +191,11 @@ Public Class RulesTests
         ' Week 1: 60h driving, 63h work; weeks 1 and 2: 105h driving.
         Assert.Equal({240}, Found(D, MaxContinuousDrivingTime))
         Assert.Equal({900}, Found(D, MaxContinuousDriving))
+        ' Each breach starts where the limit is reached: 56h on Saturday 13:45, 90h on Thursday 10:00.
+        Dim Weekly As Infringement = (From I As Infringement In D.Infringements Where I.Type = MaxContinuousDrivingTime).Single
+        Dim Fortnightly As Infringement = (From I As Infringement In D.Infringements Where I.Type = MaxContinuousDriving).Single
+        Assert.Equal(#12/5/2026 1:45:00 PM#, Weekly.StartDate.AddMinutes(Weekly.StartTime))
+        Assert.Equal(#12/10/2026 10:00:00 AM#, Fortnightly.StartDate.AddMinutes(Fortnightly.StartTime))
         Assert.Equal({180}, Found(D, MaxWeekWorkTime))
     End Sub
 
