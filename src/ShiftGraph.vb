@@ -37,11 +37,13 @@ Public Class ShiftGraph
 
         Dim bmp As New Bitmap(picMain.Width, picMain.Height)
         Dim g As Graphics = Graphics.FromImage(bmp)
+        Dim fntCaption As New Font(Me.Font.FontFamily, Me.Font.Size + 2, FontStyle.Bold, GraphicsUnit.Point)
 
-        Dim sizeF As SizeF = g.MeasureString(strText, Me.Font)
+        Dim sizeF As SizeF = g.MeasureString(strText, fntCaption)
         Dim intLen2 As Integer = CInt(sizeF.Width)
 
-        g.DrawString(strText, New Font(Me.Font.FontFamily, Me.Font.Size + 2, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, CSng((Me.Width / 2) - (intLen2 / 2)), 2)
+        g.DrawString(strText, fntCaption, Brushes.Black, CSng((Me.Width / 2) - (intLen2 / 2)), 2)
+        fntCaption.Dispose()
 
         ' The axis starts at the first activity's start, rounded down to the hour, and spans 1440
         ' minutes. The shift needs at least one activity.
@@ -97,6 +99,7 @@ Public Class ShiftGraph
             ' Bars rise from a baseline FontHeight + 4 pixels above the bottom, which leaves room
             ' for the time labels.
             g.FillRectangle(brsBrush, intFrom, Me.Height - Me.FontHeight - 4 - intY, CInt(a.Duration * dblPixelsPerMinute), intY)
+            brsBrush.Dispose()
 
             ' Stored in activity order, so the 1-based index is the number raised by
             ' MouseOverActivity.
@@ -106,7 +109,9 @@ Public Class ShiftGraph
             ' hatched too.
             If blnJustBeforeMidnight And a.Type = Activity.ActivityType.Driving Then
                 colorBStroke = Color.Black
-                g.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(HatchStyle.BackwardDiagonal, colorBStroke, colorColor), intFrom, Me.Height - Me.FontHeight - 4 - intY, CInt(a.Duration * dblPixelsPerMinute), intY)
+                Using hbDriving As New System.Drawing.Drawing2D.HatchBrush(HatchStyle.BackwardDiagonal, colorBStroke, colorColor)
+                    g.FillRectangle(hbDriving, intFrom, Me.Height - Me.FontHeight - 4 - intY, CInt(a.Duration * dblPixelsPerMinute), intY)
+                End Using
             End If
 
             For Each i As Infringement In a.Infringements
@@ -133,7 +138,9 @@ Public Class ShiftGraph
                     ' The hatch runs from the breach start to the activity's end.
                     Dim intLenI As Integer = CInt((a.EndTime - i.StartTime) * dblPixelsPerMinute)
 
-                    g.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(HatchStyle.BackwardDiagonal, colorBStroke, colorColor), intFromI, Me.Height - Me.FontHeight - 4 - intY, intLenI, intY)
+                    Using hbInfringement As New System.Drawing.Drawing2D.HatchBrush(HatchStyle.BackwardDiagonal, colorBStroke, colorColor)
+                        g.FillRectangle(hbInfringement, intFromI, Me.Height - Me.FontHeight - 4 - intY, intLenI, intY)
+                    End Using
                 End If
 
             Next i
@@ -153,6 +160,7 @@ Public Class ShiftGraph
             End If
 
             g.FillRectangle(brsBrush, intFrom, Me.Height - Me.FontHeight - 4 - intY, CInt(DrawShift.DailyRest.Duration * dblPixelsPerMinute), intY)
+            brsBrush.Dispose()
 
             If blnDisplayInfringementDailyRest = True Then
 
@@ -166,7 +174,9 @@ Public Class ShiftGraph
                             intFromI = CInt(10 + ((1440 - intDisplayMinutesFrom) * dblPixelsPerMinute) + (i.StartTime * dblPixelsPerMinute))
                         End If
 
-                        g.FillRectangle(New System.Drawing.Drawing2D.HatchBrush(HatchStyle.BackwardDiagonal, colorBStroke, colorColor), intFromI, Me.Height - Me.FontHeight - 4 - intY, CInt(DrawShift.DailyRest.Duration * dblPixelsPerMinute), intY)
+                        Using hbRest As New System.Drawing.Drawing2D.HatchBrush(HatchStyle.BackwardDiagonal, colorBStroke, colorColor)
+                            g.FillRectangle(hbRest, intFromI, Me.Height - Me.FontHeight - 4 - intY, CInt(DrawShift.DailyRest.Duration * dblPixelsPerMinute), intY)
+                        End Using
 
                     End If
                 Next i
@@ -203,7 +213,10 @@ Public Class ShiftGraph
 
         Next intMinute
 
+        g.Dispose()
+        Dim imgOld As Image = picMain.Image
         picMain.Image = bmp
+        If Not IsNothing(imgOld) Then imgOld.Dispose()
 
     End Sub
 
@@ -298,6 +311,7 @@ Public Class ShiftGraph
         ' Paints white straight onto the screen; picMain.Image is left set.
         Dim g As Graphics = picMain.CreateGraphics
         g.Clear(Color.White)
+        g.Dispose()
 
     End Sub
 
