@@ -64,8 +64,8 @@ Public Class frmArchive
             cmd.Parameters.AddWithValue("@DBID", dbOrg.Tag)
             Dim dtr As SqlDataReader = cmd.ExecuteReader
 
-            Dim sql As String
-            Dim dbName As Object
+            Dim sql As String = ""
+            Dim dbName As Object = Nothing
             While dtr.Read
                 ' The first character of DocumentID prefixes the table name, e.g. "X12" gives
                 ' "XDocuments.[DBName]=@DBName". If several rows come back, only the last one read
@@ -74,6 +74,8 @@ Public Class frmArchive
                 dbName = dtr("DocumentID")
             End While
             dtr.Close()
+
+            If sql = "" Then Continue For
 
             ' Returns at most 10 rows per organisation. With no ORDER BY, which 10 is not fixed.
             cmd = New SqlCommand("SELECT top 10 DocumentID, " & _
@@ -222,16 +224,16 @@ Public Class frmArchive
                     Dim b(dtr("FileSize")) As Byte
                     b = dtr("Document")
                     Dim fs As FileStream
-                    fs = fi.OpenWrite()
+                    fs = fi.Open(FileMode.Create)
                     ' Writes FileSize bytes from the Document column.
                     fs.Write(b, 0, dtr("FileSize"))
                     fs.Close()
 
                     ' Only rows written without an exception are counted. A row that throws is
-                    ' skipped silently.
+                    ' reported and skipped.
                     intScanExportNumber += 1
                 Catch ex As Exception
-
+                    MsgBox(dtr("Name").ToString & ": " & ex.Message, MsgBoxStyle.Exclamation)
                 End Try
             End While
             dtr.Close()
