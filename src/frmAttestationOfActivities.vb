@@ -38,8 +38,9 @@ Public Class frmAttestationOfActivities
 
         If DataSource = DataSourceType.TISOffice Then
             Dim rdrData As SqlDataReader
+            Dim cnTISAdminDB As SqlConnection = Nothing
             Try
-                Dim cnTISAdminDB As New SqlConnection(ConnectionStringTISAdminDB())
+                cnTISAdminDB = New SqlConnection(ConnectionStringTISAdminDB())
                 cnTISAdminDB.Open()
                 Dim cmd As New SqlCommand("SELECT TOP 1 * FROM CompanyProfile WHERE " & GetSettingAllUsers("DefaultProfiles", "CompanyProfile", "Name") & "='Default'", cnTISAdminDB)
                 rdrData = cmd.ExecuteReader
@@ -55,6 +56,7 @@ Public Class frmAttestationOfActivities
                 rdrData.Close()
                 cnTISAdminDB.Close()
             Catch ex As Exception
+                If cnTISAdminDB IsNot Nothing Then cnTISAdminDB.Close()
                 MsgBox(Translate("Can't read the default profile from TISAdmin.mdf", ""), MsgBoxStyle.Critical)
                 ' Leaving here skips the rest of Load. No free periods are built, the driver list
                 ' stays empty and the cursor is not reset.
