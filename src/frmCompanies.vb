@@ -33,7 +33,7 @@ Public Class frmCompanies
             dgCompanies.DataSource = dt
             dgCompanies.Columns(0).Visible = False
         Else
-            da2 = New OleDb.OleDbDataAdapter("SELECT * FROM COMPANIES ORDER BY COMPANY_NAME", cnDB)
+            da2 = New OleDb.OleDbDataAdapter("SELECT * FROM COMPANIES ORDER BY CO_NAME", cnDB)
 
             ' Same for the local database; without it da2.Update has no commands to apply.
             cb2 = New OleDb.OleDbCommandBuilder(da2)
