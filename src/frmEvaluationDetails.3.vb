@@ -300,7 +300,7 @@ Partial Public Class frmEvaluationDetails
                     Dim objItem As New ListViewItem(CType(intIndex, String))
                     objItem.Tag = intIndex
                     objItem.SubItems.Add(CType(objActDate, String))
-                    objItem.SubItems.Add(Format(objActDate, "DDDD").ToUpper)
+                    objItem.SubItems.Add(Format(objActDate, "dddd").ToUpper)
 
                     If .HaveActivityDate(objActDate) Then
                         objItem.SubItems.Add(GetTimeString(.FirstActivityTimeDate(objActDate)))
