@@ -189,6 +189,7 @@ Partial Public Class frmEvaluationDetails
             ' returns False.
             DrawSpeedGraph = (DriverSpeed.SpeedProfile.Count > 0)
         Catch ex As Exception
+            Cursor = System.Windows.Forms.Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error DrawSpeedGraph")
         End Try
     End Function
@@ -228,6 +229,7 @@ Partial Public Class frmEvaluationDetails
         frm.WindowState = FormWindowState.Maximized
         ' The preview raises PrintPage to render the page.
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument.PrintPage
@@ -245,6 +247,7 @@ Partial Public Class frmEvaluationDetails
             ' A drawing error is reported and the page still ends with the driver name on it.
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
+        objFont.Dispose()
 
     End Sub
 
