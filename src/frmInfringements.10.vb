@@ -301,17 +301,17 @@ Partial Public Class frmInfringements
         ' Determine if clicked column is already the column that is being sorted.
         If (e.Column = lvwColumnSorter.SortColumn) Then
             ' Switch the current sort direction for this column.
-            If (lvwColumnSorter.Order = SortOrder.None) Then
-                ' Order only alternates between None and Ascending, and a newly clicked column
-                ' starts at None. lvwColumnSorter must already be assigned before the first click.
-                lvwColumnSorter.Order = SortOrder.Ascending
+            If (lvwColumnSorter.Order = SortOrder.Ascending) Then
+                ' Order alternates between Ascending and Descending, and a newly clicked column
+                ' starts at Ascending. lvwColumnSorter must already be assigned before the first click.
+                lvwColumnSorter.Order = SortOrder.Descending
             Else
-                lvwColumnSorter.Order = SortOrder.None
+                lvwColumnSorter.Order = SortOrder.Ascending
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = SortOrder.None
+            lvwColumnSorter.Order = SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.
