@@ -51,7 +51,7 @@ Partial Public Class frmInfringements
             Next L
 
             For Each V In lstVehicles.CheckedItems
-                V.Checked = (V.SubItems(intCol).Text = Translate("Full", ""))
+                V.Checked = (V.SubItems(intCol).Text = Translate("Disponible", ""))
             Next V
 
         End If
@@ -117,8 +117,8 @@ Partial Public Class frmInfringements
         ' Counts every listed driver and vehicle, not only checked ones. For example, 60 drivers
         ' plus 40 vehicles gives 100, which triggers the prompt.
         If chkDetailedList.Checked And lstDrivers.Items.Count + lstVehicles.Items.Count > 99 Then
-            ' A No answer clears the checkbox and skips the refill.
-            If MsgBox(Translate("Se va a listar una gran cantidad de datos", "") & vbCrLf & vbCrLf & Translate("¿ Quiere que cambie el criterio ?", ""), MsgBoxStyle.YesNo) = MsgBoxResult.No Then
+            ' A Yes answer clears the checkbox and skips the refill.
+            If MsgBox(Translate("Se va a listar una gran cantidad de datos", "") & vbCrLf & vbCrLf & Translate("¿ Quiere que cambie el criterio ?", ""), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 chkDetailedList.Checked = False
                 Exit Sub
             End If
