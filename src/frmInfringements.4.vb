@@ -20,11 +20,13 @@ Partial Public Class frmInfringements
         End If
         ' These keys match the ones Load reads. Booleans are stored as text and read back with
         ' CBool. ShowHelp is not written here.
-        SaveSetting("Infringements", "Options", "ReportLastDays", CStr(udPeriodLastDays.Value))
-        SaveSetting("Infringements", "Options", "FormState", CStr(CInt(Me.WindowState)))
-        SaveSetting("Infringements", "Options", "ShowInternationalCarriageOfPassengers", chkInternationalCarriageOfPassengers.Checked)
-        SaveSetting("Infringements", "Options", "DisplayAETRSelection", chkDisplayAETRSelection.Checked)
-        SaveSetting("Infringements", "Options", "TimeZoneUTC", chkUTC.Checked)
+        If DataSource <> DataSourceType.TDCS Then
+            SaveSetting("Infringements", "Options", "ReportLastDays", CStr(udPeriodLastDays.Value))
+            SaveSetting("Infringements", "Options", "FormState", CStr(CInt(Me.WindowState)))
+            SaveSetting("Infringements", "Options", "ShowInternationalCarriageOfPassengers", chkInternationalCarriageOfPassengers.Checked)
+            SaveSetting("Infringements", "Options", "DisplayAETRSelection", chkDisplayAETRSelection.Checked)
+            SaveSetting("Infringements", "Options", "TimeZoneUTC", chkUTC.Checked)
+        End If
     End Sub
 
     Private Sub frmInfringements_GiveFeedback(ByVal sender As Object, ByVal e As System.Windows.Forms.GiveFeedbackEventArgs) Handles Me.GiveFeedback
