@@ -91,11 +91,15 @@ Partial Public Class frmInfringements
                                                 "WHERE p.DriverID = @DriverID GROUP BY p.DriverID;", cnDB)
                         myCMD.Parameters.AddWithValue("@DriverID", li.Tag)
                         drExecuted = myCMD.ExecuteReader
-                        While drExecuted.Read
+                        If drExecuted.Read Then
                             If Not IsDBNull(drExecuted("Pokuta")) Then li.SubItems.Add(drExecuted("Pokuta").ToString) Else li.SubItems.Add("")
                             If Not IsDBNull(drExecuted("fRychlost")) Then li.SubItems.Add(drExecuted("fRychlost").ToString) Else li.SubItems.Add("")
                             If Not IsDBNull(drExecuted("PhotoNo")) Then li.SubItems.Add(drExecuted("PhotoNo").ToString) Else li.SubItems.Add("")
-                        End While
+                        Else
+                            li.SubItems.Add("")
+                            li.SubItems.Add("")
+                            li.SubItems.Add("")
+                        End If
                         li.SubItems.Add(Translate("Počet Prekročení", ""))
                         li.SubItems.Add(Translate("Pokuta", ""))
                         li.SubItems.Add(Translate("Rýchlosť", ""))
@@ -127,7 +131,7 @@ Partial Public Class frmInfringements
                     strFolderName = My.Computer.FileSystem.GetDirectoryInfo(DirDriver).Name
                     LiDriver = New ListViewItem(strFolderName)
                     ' The start and end dates begin as far-apart placeholders. Each activity file
-                    ' that parses overwrites them.
+                    ' that parses widens them to the earliest start and latest end.
                     dtFrom = DateSerial(2900, 1, 1)
                     dtTo = DateSerial(1900, 1, 1)
 
@@ -138,7 +142,7 @@ Partial Public Class frmInfringements
                             ' The start date is the second ';' field of the file's second line.
                             InfoLineArray = Split(InfoArray(1), ";")
                             If InfoLineArray.Length > 1 Then
-                                If IsDate(InfoLineArray(1)) Then dtFrom = MyCDate(InfoLineArray(1))
+                                If IsDate(InfoLineArray(1)) AndAlso MyCDate(InfoLineArray(1)) < dtFrom Then dtFrom = MyCDate(InfoLineArray(1))
                             End If
                             ' This scans upward from the last line to the first one that contains
                             ' ':'. Its second ':' field is taken as the end date.
@@ -147,7 +151,7 @@ Partial Public Class frmInfringements
                                 If InfoLineArray.Length > 1 Then Exit For
                             Next
                             If InfoLineArray.Length > 1 Then
-                                If IsDate(InfoLineArray(1)) Then dtTo = MyCDate(InfoLineArray(1))
+                                If IsDate(InfoLineArray(1)) AndAlso MyCDate(InfoLineArray(1)) > dtTo Then dtTo = MyCDate(InfoLineArray(1))
                             End If
                         End If
                     Next
@@ -162,7 +166,7 @@ Partial Public Class frmInfringements
                     End If
 
                     ' If the start and end are equal, both date cells are left blank.
-                    If dtFrom < dtTo Then
+                    If dtFrom < dtTo AndAlso dtFrom > DateSerial(1900, 1, 1) AndAlso dtTo < DateSerial(2900, 1, 1) Then
                         LiDriver.SubItems.Add(dtFrom.ToShortDateString)
                         LiDriver.SubItems.Add(dtTo.ToShortDateString)
                     Else
