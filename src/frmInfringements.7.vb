@@ -38,7 +38,7 @@ Partial Public Class frmInfringements
                     If lstSites.CheckedItems.Count > 0 Then
                         ' Doubling quotes keeps a site code that contains an apostrophe inside the
                         ' SQL string literal.
-                        where = "WHERE (VEHICLES.HCODE='" & sites.Replace("'", "''") & "' )"
+                        where = "WHERE (VEHICLES.HCODE IN ('" & sites.Replace("'", "''").Replace("|", "','") & "') )"
                     Else
                         where = ""
                     End If
@@ -47,13 +47,13 @@ Partial Public Class frmInfringements
                     params = "SELECT  DISTINCT VEHICLES.VEHREGNO, VEHICLES.HCODE"
                     joins = ""
                     If lstSites.CheckedItems.Count > 0 Then
-                        where = "WHERE (VEHICLES.HCODE='" & sites.Replace("'", "''") & "')"
+                        where = "WHERE (VEHICLES.HCODE IN ('" & sites.Replace("'", "''").Replace("|", "','") & "'))"
                     Else
                         where = ""
                     End If
                 End If
 
-                command = New SqlCommand("EXEC " & params & " FROM VEHICLES " & joins & where & " ORDER BY VEHICLES.VEHREGNO", cnDB)
+                command = New SqlCommand(params & " FROM VEHICLES " & joins & where & " ORDER BY VEHICLES.VEHREGNO", cnDB)
 
                 reader = command.ExecuteReader
                 Do While reader.Read
@@ -83,7 +83,7 @@ Partial Public Class frmInfringements
                     For Each item In lstVehicles.Items
                         ' The query takes only the newest SANOS row, so the loop runs at most
                         ' once. If no row matches, the item keeps only its code subitem.
-                        command = New SqlCommand("SELECT TOP 1 * FROM SANOS WHERE SANOS.VEHREGNO='" & Replace(item.Tag & "", "'", "''") & "' OR SANOS.HCODE='" & Replace(item.Tag & "", "'", "''") & "' ORDER BY SANOS.DATUM DESC", cnDB)
+                        command = New SqlCommand("SELECT TOP 1 * FROM SANOS WHERE SANOS.VEHREGNO='" & Replace(item.Text & "", "'", "''") & "' AND SANOS.HCODE='" & Replace(item.Tag & "", "'", "''") & "' ORDER BY SANOS.DATUM DESC", cnDB)
                         reader = command.ExecuteReader
                         Do While reader.Read()
                             If Not IsDBNull(reader("SNO")) Then
