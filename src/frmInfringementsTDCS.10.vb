@@ -190,15 +190,15 @@ Partial Public Class frmInfringementsTDCS
         ' Determine whether the clicked column is already the one that is being sorted.
         If e.Column = lvwColumnSorter.SortColumn Then
             ' Reverse the current sort direction for this column.
-            If lvwColumnSorter.Order = SortOrder.None Then
+            If lvwColumnSorter.Order <> SortOrder.Ascending Then
                 lvwColumnSorter.Order = SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = SortOrder.None
+                lvwColumnSorter.Order = SortOrder.Descending
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = SortOrder.None
+            lvwColumnSorter.Order = SortOrder.Ascending
         End If
         ' Perform the sort with these new sort options.
         lstDriversEvaluation.Sort()

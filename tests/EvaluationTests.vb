@@ -62,6 +62,12 @@ Public Class EvaluationTests
             Assert.Equal(44, frm.lstActivitiesAll.Items.Count)
             frm.udShift.Value = 3
             Assert.Equal(7, frm.lstActivities.Items.Count)
+            ' A header click sorts the list ascending, a second click descending
+            Dim OnColumnClick As Reflection.MethodInfo = GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            OnColumnClick.Invoke(frm.lstDriversEvaluation, {New ColumnClickEventArgs(2)})
+            Assert.Equal(SortOrder.Ascending, CType(frm.lstDriversEvaluation.ListViewItemSorter, ListViewColumnSorter).Order)
+            OnColumnClick.Invoke(frm.lstDriversEvaluation, {New ColumnClickEventArgs(2)})
+            Assert.Equal(SortOrder.Descending, CType(frm.lstDriversEvaluation.ListViewItemSorter, ListViewColumnSorter).Order)
         Finally
             frm.Close()
         End Try
