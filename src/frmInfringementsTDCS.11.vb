@@ -18,6 +18,7 @@ Partial Public Class frmInfringementsTDCS
       ' The status timer stays off while the progress label and bar are in use, and is re-enabled
       ' at the end.
       Me.tmrStatus.Enabled = False
+      Me.lstDriversEvaluation.Enabled = False
       Me.ToolStripStatusLabel1.Visible = True
       Me.ToolStripProgressBar1.Visible = True
       Me.Cursor = Cursors.WaitCursor
@@ -107,12 +108,12 @@ Partial Public Class frmInfringementsTDCS
           oItem = New ListViewItem(Translate("Totals", ""))
           oItem.Tag = 0
           oItem.SubItems.Add("")
-          oItem.SubItems.Add("")
-          oItem.SubItems.Add("")
           oItem.SubItems.Add(GetTimeString(oDriver.ShiftsTotal(Driver.ShiftsTotalType.Duration, Activity.ActivityType.Unknown)))
           oItem.SubItems.Add(GetTimeString(oDriver.ShiftsTotal(Driver.ShiftsTotalType.DurationDay, Activity.ActivityType.Unknown)))
           oItem.SubItems.Add(GetTimeString(oDriver.ShiftsTotal(Driver.ShiftsTotalType.DurationNight, Activity.ActivityType.Unknown)))
           oItem.SubItems.Add(GetTimeString(oDriver.ShiftsTotal(Driver.ShiftsTotalType.Worktime, Activity.ActivityType.Unknown)))
+          oItem.SubItems.Add("")
+          oItem.SubItems.Add("")
           oItem.SubItems.Add("")
           oItem.SubItems.Add(GetTimeString(oDriver.ShiftsTotal(Driver.ShiftsTotalType.ActivitiesDuration, Activity.ActivityType.Rest)))
           oItem.SubItems.Add(GetTimeString(oDriver.ShiftsTotal(Driver.ShiftsTotalType.ActivitiesDuration, Activity.ActivityType.Passive)))
@@ -357,6 +358,8 @@ Partial Public Class frmInfringementsTDCS
       Me.ToolStripStatusLabel1.Visible = False
       Me.ToolStripProgressBar1.Visible = False
 
+      Me.lstDriversEvaluation.Enabled = True
+      Me.lstDriversEvaluation.Focus()
       Me.tmrStatus.Enabled = True
 
     End If

@@ -57,6 +57,8 @@ Public Class EvaluationTests
             Application.DoEvents()
             ' Five shifts and the totals; the first shift's nine activities and its graph
             Assert.Equal(6, frm.lstShiftsTotal.Items.Count)
+            ' The totals stand under the shifts' columns: the total duration under Duration
+            Assert.Equal(GetTimeString(frm.SelectedDriver.ShiftsTotal(Driver.ShiftsTotalType.Duration, Activity.ActivityType.Unknown)), frm.lstShiftsTotal.Items(5).SubItems(2).Text)
             Assert.Equal(9, frm.lstActivities.Items.Count)
             Assert.StartsWith("Lukáš Baláž ", frm.ShiftGraph1.Caption)
             Assert.Equal(44, frm.lstActivitiesAll.Items.Count)
