@@ -93,7 +93,7 @@ Partial Public Class frmInfringementsTDCS
         If commandCompanySearch.ExecuteScalar = 0 Then
             ' Answering No leaves the database unchanged, but the quick settings have already been
             ' copied into the wizard.
-            If MsgBox(Translate("Site {0} is not in the database. Do you want to create a new one?", ""), vbQuestion + vbYesNo, cmbAssignDriversCompaniesQuick.Text) = vbNo Then
+            If MsgBox(Replace(Translate("Site {0} is not in the database. Do you want to create a new one?", ""), "{0}", cmbAssignDriversCompaniesQuick.Text), vbQuestion + vbYesNo, cmbAssignDriversCompaniesQuick.Text) = vbNo Then
                 Exit Sub
             End If
             ' The new ID is the current maximum plus one, for example 7 becomes 8. On an empty
