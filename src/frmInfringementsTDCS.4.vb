@@ -302,7 +302,7 @@ Partial Public Class frmInfringementsTDCS
 
             ' The same once-only guard applies here, keyed on code '73'. It maps source codes '72'
             ' and '75' to '73'.
-            If GetCommand("SELECT COUNT(*) FROM INFO_INCIDENTY_ZAZNAM_ZAZNAM WHERE ZAZNAMKOD = '73'", cnDB).ExecuteScalar = 0 Then
+            If GetCommand("SELECT COUNT(*) FROM INFO_INCIDENTY_ZAZNAM_ZAZNAM WHERE ZAZNAMKODNEW = '73'", cnDB).ExecuteScalar = 0 Then
                 GetCommand("INSERT INTO INFO_INCIDENTY_ZAZNAM_ZAZNAM " & _
                      "SELECT " & _
                      "INFO_INCIDENTY_ZAZNAM.ZAZNAMID AS ZAZNAMID, " & _
@@ -317,7 +317,7 @@ Partial Public Class frmInfringementsTDCS
             End If
 
             ' This is the once-only guard keyed on '13a'. It maps source code '13' to '13a'.
-            If GetCommand("SELECT COUNT(*) FROM INFO_INCIDENTY_ZAZNAM_ZAZNAM WHERE ZAZNAMKOD = '13a'", cnDB).ExecuteScalar = 0 Then
+            If GetCommand("SELECT COUNT(*) FROM INFO_INCIDENTY_ZAZNAM_ZAZNAM WHERE ZAZNAMKODNEW = '13a'", cnDB).ExecuteScalar = 0 Then
                 GetCommand("INSERT INTO INFO_INCIDENTY_ZAZNAM_ZAZNAM " & _
                      "SELECT " & _
                      "INFO_INCIDENTY_ZAZNAM.ZAZNAMID AS ZAZNAMID, " & _
