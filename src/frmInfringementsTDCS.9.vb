@@ -99,9 +99,9 @@ Partial Public Class frmInfringementsTDCS
 
             If blnNoAllowed = True Then
                 If blnFilledData Then
-                    ' The report type named is "Vehicles" whenever TDCSDrivers is False, otherwise
-                    ' "Driver".
-                    MsgBox(Translate("Cannot Check", "") & " " & IIf(TDCSDrivers = False, "Vehicles", "Driver") & " Report." & vbCrLf & vbCrLf & Translate("This particular report is already displayed in its own Tab on this form.", ""), MsgBoxStyle.Exclamation, Translate("Error!", ""))
+                    ' The report type named is "Driver" whenever TDCSDrivers is False, otherwise
+                    ' "Vehicles".
+                    MsgBox(Translate("Cannot Check", "") & " " & IIf(TDCSDrivers = False, "Driver", "Vehicles") & " Report." & vbCrLf & vbCrLf & Translate("This particular report is already displayed in its own Tab on this form.", ""), MsgBoxStyle.Exclamation, Translate("Error!", ""))
                 End If
                 ' Setting Checked raises ItemChecked again. That nested call sees the item
                 ' unticked, skips this block and resets the visibility.
