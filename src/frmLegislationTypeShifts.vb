@@ -11,6 +11,8 @@ Public Class frmLegislationTypeShifts
     ''' those bulk changes don't switch the option back to "Selected".
     ''' </summary>
     Private blnFilledData As Boolean = True
+    ' True while lstDrivers_SelectedIndexChanged adds the rows of the selected driver
+    Private blnLoadingShifts As Boolean = False
     ' Vrai quand la liste sites est pleine de données
 #End Region
 
@@ -208,8 +210,8 @@ Public Class frmLegislationTypeShifts
                         objLstShift.Checked = True
                     End If
                     If Array.IndexOf(strNonAETR, strStartLocation.ToLower) > -1 Or Array.IndexOf(strNonAETR, strEndLocation.ToLower) > -1 Then
-                        strType = Translate("AETR", "")
-                        objLstShift.Checked = True
+                        strType = Translate("Regulations", "")
+                        objLstShift.Checked = False
                     End If
                 End If
 
@@ -237,7 +239,9 @@ Public Class frmLegislationTypeShifts
                     drDatabase.Close()
                 End If
 
+                blnLoadingShifts = True
                 lstShifts.Items.Add(objLstShift)
+                blnLoadingShifts = False
             Next objShift
 
             Me.Cursor = Cursors.Default
@@ -253,7 +257,7 @@ Public Class frmLegislationTypeShifts
         Dim cmdDatabase As SqlClient.SqlCommand
 
         ' A check changed by hand while the flag is True moves the option to "Selected".
-        If blnFilledData = True Then optShiftsSelected.Checked = True
+        If blnFilledData = True And Not blnLoadingShifts Then optShiftsSelected.Checked = True
 
         ' Item indices are zero-based and the Shifts collection starts at 1. This depends on the
         ' rows being in the same order as the collection.
@@ -265,11 +269,11 @@ Public Class frmLegislationTypeShifts
             objShift.Legislation = Shift.LegislationType.Regulations
         End If
 
-        If DataSource = DataSourceType.TISOffice Then
-            ' For TISOffice every check change is written at once: AETR is cleared on the Shift
-            ' row, then a TypeShifts row is inserted with 1 if checked or 0 if not. Each toggle
-            ' inserts another row.
-            cmdDatabase = New SqlClient.SqlCommand("UPDATE Shift SET AETR = 0 WHERE Driver = @Driver AND StartDate = " & FormatSQLServerDate(objShift.StartDate) & " AND StartTime = @StartTime", cnDB)
+        If DataSource = DataSourceType.TISOffice And Not blnLoadingShifts Then
+            ' For TISOffice every check change outside the list fill is written at once: AETR is
+            ' set on the Shift row, then a TypeShifts row is inserted with 1 if checked or 0 if
+            ' not. Each toggle inserts another row.
+            cmdDatabase = New SqlClient.SqlCommand("UPDATE Shift SET AETR = " & IIf(e.Item.Checked = True, "1", "0") & " WHERE Driver = @Driver AND StartDate = " & FormatSQLServerDate(objShift.StartDate) & " AND StartTime = @StartTime", cnDB)
             cmdDatabase.Parameters.AddWithValue("@Driver", SelectedDriver.ID)
             cmdDatabase.Parameters.AddWithValue("@StartTime", objShift.StartTime)
             cmdDatabase.ExecuteNonQuery()
