@@ -20,7 +20,7 @@ Partial Public Class frmProtocolControllerSlovak
                     Exit Sub
                 Case MsgBoxResult.Yes
                     Call btnUlozit_Click(sender, e)
-                    e.Cancel = True
+                    e.Cancel = Not blnUlozeny
             End Select
         End If
         frmReports.Close()
@@ -31,6 +31,7 @@ Partial Public Class frmProtocolControllerSlovak
         If My.Computer.FileSystem.FileExists(DBProtocols) Then
             cnDBProtocols = New OleDbConnection(My.Resources.ConnectionString & DBProtocols & ";")
             Cursor = Cursors.WaitCursor
+            Try
             cnDBProtocols.Open()
             ' The schema is checked and extended on every load while the connection is open. This
             ' happens before anything else queries the table.
@@ -42,7 +43,10 @@ Partial Public Class frmProtocolControllerSlovak
             ' the place of inspection.
             cmd = New OleDbCommand(My.Resources.mrefrProtocolYOGOSLAVIA & FormatSQLDate(Today) & ";", cnDBProtocols)
             txtMiestoKontroly.Text = cmd.ExecuteScalar
-            cnDBProtocols.Close()
+            Finally
+                Cursor = Cursors.Default
+                cnDBProtocols.Close()
+            End Try
         Else
             MsgBox(My.Resources.msgDBProtocolFileNotFound, MsgBoxStyle.Critical, DBProtocols)
         End If
@@ -179,34 +183,46 @@ Partial Public Class frmProtocolControllerSlovak
             ' Only the order of the parameters does.
             Dim cmd As New OleDbCommand("SELECT * FROM Vodici WHERE MenoVodica=?;", cnDBProtocols)
             cmd.Parameters.AddWithValue("MenoVodica", cmbMenoVodica.Text)
+            Try
             Dim dr As OleDbDataReader = cmd.ExecuteReader
             While dr.Read
-                txtNarodenie.Text = dr.Item("Narodenie")
-                txtAdresa.Text = dr.Item("Adresa")
-                cmbPrislusnost.Text = dr.Item("Prislusnost")
-                txtCOP.Text = dr.Item("COP")
-                txtCVP.Text = dr.Item("CVP")
-                txtAdresaDopravcu.Text = dr.Item("DICO_Adresa")
-                txtICO.Text = dr.Item("DICO_ICO")
-                txtECV.Text = dr.Item("DICO_ECV")
-                cmbStat.Text = dr.Item("DICO_Stat")
-                txtOEV.Text = dr.Item("DICO_OEV")
-                txtECVN.Text = dr.Item("DICO_ECVN")
-                cmbStatN.Text = dr.Item("DICO_StatN")
-                txtOEVN.Text = dr.Item("DICO_OEVN")
-                txtHmotnost.Text = dr.Item("DICO_Hmotnost")
-                chkPrepravaOsob.Checked = dr.Item("CinnostDopravca_1")
-                chkPrepravaTovaru.Checked = dr.Item("CinnostDopravca_2")
-                chkInaPreprava.Checked = dr.Item("CinnostDopravca_3")
-                chkVnutrostatna.Checked = dr.Item("Cesty_1")
-                chkMedzinarodna.Checked = dr.Item("Cesty_2")
-                chkVlastna.Checked = dr.Item("Vozidla_1")
-                chkCudzia.Checked = dr.Item("Vozidla_2")
+                txtNarodenie.Text = NaText(dr.Item("Narodenie"))
+                txtAdresa.Text = NaText(dr.Item("Adresa"))
+                cmbPrislusnost.Text = NaText(dr.Item("Prislusnost"))
+                txtCOP.Text = NaText(dr.Item("COP"))
+                txtCVP.Text = NaText(dr.Item("CVP"))
+                txtAdresaDopravcu.Text = NaText(dr.Item("DICO_Adresa"))
+                txtICO.Text = NaText(dr.Item("DICO_ICO"))
+                txtECV.Text = NaText(dr.Item("DICO_ECV"))
+                cmbStat.Text = NaText(dr.Item("DICO_Stat"))
+                txtOEV.Text = NaText(dr.Item("DICO_OEV"))
+                txtECVN.Text = NaText(dr.Item("DICO_ECVN"))
+                cmbStatN.Text = NaText(dr.Item("DICO_StatN"))
+                txtOEVN.Text = NaText(dr.Item("DICO_OEVN"))
+                txtHmotnost.Text = NaText(dr.Item("DICO_Hmotnost"))
+                chkPrepravaOsob.Checked = NaBool(dr.Item("CinnostDopravca_1"))
+                chkPrepravaTovaru.Checked = NaBool(dr.Item("CinnostDopravca_2"))
+                chkInaPreprava.Checked = NaBool(dr.Item("CinnostDopravca_3"))
+                chkVnutrostatna.Checked = NaBool(dr.Item("Cesty_1"))
+                chkMedzinarodna.Checked = NaBool(dr.Item("Cesty_2"))
+                chkVlastna.Checked = NaBool(dr.Item("Vozidla_1"))
+                chkCudzia.Checked = NaBool(dr.Item("Vozidla_2"))
             End While
-            cnDBProtocols.Close()
+            Finally
+                cnDBProtocols.Close()
+            End Try
         End If
 
     End Sub
+
+    Private Function NaText(ByVal hodnota As Object) As String
+        If IsDBNull(hodnota) Then Return ""
+        Return CStr(hodnota)
+    End Function
+
+    Private Function NaBool(ByVal hodnota As Object) As Boolean
+        Return Not IsDBNull(hodnota) AndAlso CBool(hodnota)
+    End Function
 
     Private Function PocetKruzkov() As Integer
         PocetKruzkov = 0
