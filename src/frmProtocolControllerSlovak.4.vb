@@ -18,10 +18,13 @@ Partial Public Class frmProtocolControllerSlovak
 		  Format(udCisloPorC.Value, "00") & "-" & udCisloID.Value & "-" & udCisloRok.Value.ToString.Substring(2)
 
 		cnDBProtocols.Open()
+		Try
+		Dim trn As OleDbTransaction = cnDBProtocols.BeginTransaction()
 
 		Dim cmd As New OleDb.OleDbCommand("SELECT COUNT(*) FROM Infringements WHERE ProtocolTitle = '" & strNazovVZ & "'", _
 																			cnDBProtocols)
 
+		cmd.Transaction = trn
 		' A protocol with the same title already exists; on confirmation all its rows are deleted
 		' so the insert below replaces it.
 		If cmd.ExecuteScalar > 0 Then
@@ -30,6 +33,7 @@ Partial Public Class frmProtocolControllerSlovak
 
 				cmd = New OleDb.OleDbCommand("DELETE * FROM Infringements WHERE ProtocolTitle = '" & strNazovVZ & "'", _
 																						cnDBProtocols)
+				cmd.Transaction = trn
 				cmd.ExecuteNonQuery()
 
 			Else
@@ -174,8 +178,12 @@ Partial Public Class frmProtocolControllerSlovak
 
 		'save
 		cmd = New OleDb.OleDbCommand(sqlCommand, cnDBProtocols)
+		cmd.Transaction = trn
 		cmd.ExecuteNonQuery()
+		trn.Commit()
+		Finally
 		cnDBProtocols.Close()
+		End Try
 
 		' The next protocol number is saved only after the insert succeeds.
 		modInfringements.SaveSettingAllUsers("Reports", "ProtocolNumber", udCisloPorC.Value + 1)
