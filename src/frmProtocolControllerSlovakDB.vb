@@ -240,6 +240,7 @@ Public Class frmProtocolControllerSlovakDB
             Next
             cisloZaznamu = cisloZaznamu + 1
         End While
+        objDataReader.Close()
 
         Dim nazovSuboru As String = strOznPrac & ChrW(169) & strOznPC & ChrW(169) & Today.Year & ChrW(169) & Format(Today.Month, "00") & ChrW(169) & Format(Today.Day, "00") & ChrW(169)
 
@@ -366,7 +367,7 @@ Public Class frmProtocolControllerSlovakDB
                         For c As Integer = 0 To (strNazvyPolozky.Length - 3)
                             Dim col As DataColumn = dtComplete.Columns(strNazvyPolozky(c).Substring(3))
                             strSQLInsert = strSQLInsert & "[" & col.ColumnName & "]" & IIf(c < strNazvyPolozky.Length - 3, ", ", "")
-                            strHodnota = strRiadokDelene(c)
+                            strHodnota = Replace(strRiadokDelene(c), "[NL]", vbNewLine,,, CompareMethod.Text)
                             Dim objHodnota As Object = strHodnota
 
                             ' The type code chooses the conversion. DT0 is parsed as a date, and
