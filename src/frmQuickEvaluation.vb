@@ -36,7 +36,7 @@ Public Class frmQuickEvaluation
                 For Each erow In foundSDrivers
                     Dim nie_je As Boolean = False
                     Dim comp As String = ""
-                    Dim foundCompRows() As System.Data.DataRow = dsCom.Tables(1).Select("ID_DRV = " & erow("ID"))
+                    Dim foundCompRows() As System.Data.DataRow = dsCom.Tables(1).Select("DRV_ID = " & erow("profileID"))
                     ' Only drivers with no company row are listed, and each starts checked.
                     nie_je = foundCompRows.Length = 0
                     If nie_je = True Then
@@ -162,7 +162,7 @@ Public Class frmQuickEvaluation
 
         For Each item As ListViewItem In Me.lstVehicles.CheckedItems
             Dim splited() As String = Split(item.Tag, "&&&")
-            Dim SPZ As String = splited(0)
+            Dim SPZ As String = splited(1)
             ' As for drivers, old rows for this registration are dropped before one new row is
             ' added.
             Dim founfDrRows() As System.Data.DataRow = dsCom.Tables(2).Select("reg_number = '" & SPZ & "'")
