@@ -292,7 +292,7 @@ Partial Class frmSettings
                                             "TDCSLocalFolder", _
                                             "c:\_DATA_FOR_INFRINGEMENTS"))
 
-        If txtTDCSLocal.Text.StartsWith("C") Then
+        If String.IsNullOrEmpty(txtTDCSLocal.Text) Then
             txtTDCSLocal.Text = "c:\_DATA_FOR_INFRINGEMENTS"
         End If
 
