@@ -6,6 +6,7 @@ Public Class frmWarnings
     Private Sub optDriversAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optDriversAll.CheckedChanged
         ' blnFilledData is cleared during bulk ticking so that ItemChecked does not switch the
         ' choice back to [TICKS].
+        If Not optDriversAll.Checked Then Exit Sub
         blnFilledData = False
         ListSelectAll(lstDrivers)
         blnFilledData = True
@@ -16,6 +17,7 @@ Public Class frmWarnings
     End Sub
 
     Private Sub optDriversNone_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optDriversNone.CheckedChanged
+        If Not optDriversNone.Checked Then Exit Sub
         blnFilledData = False
         ListSelectNone(lstDrivers)
         blnFilledData = True
