@@ -83,7 +83,7 @@ Module modInfringements
         Return datTime.Hour * 60 + datTime.Minute
     End Function
     Public Function FormatSQLServerDate(ByVal d As Date) As String
-        Return "20" & Format(d.Month, "00") & "/" & Format(d.Day, "00") & "/" & Format(d.Year, "00") & " 00:00:00"
+        Return Format(d.Month, "00") & "/" & Format(d.Day, "00") & "/" & Format(d.Year, "00") & " 00:00:00"
     End Function
     Public Function FormatSQLDate(ByVal Dat As Date) As String
         If TDCSSql Then
@@ -318,7 +318,7 @@ Module modInfringements
         ' loop.
         If OtherLanguage <> "" Then strLanguage = OtherLanguage
 
-        For Each obj As Object In rpt.ReportDefinition.Sections
+        For Each obj As Object In rpt.ReportDefinition.ReportObjects
             If obj.GetType.ToString = "CrystalDecisions.CrystalReports.Engine.TextObject" _
                 Or obj.GetType.ToString = "CrystalDecisions.CrystalReports.Engine.FieldObject" Then
                 If Controller Then

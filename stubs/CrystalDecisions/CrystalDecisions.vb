@@ -16,6 +16,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
     End Class
 
     Public Class ReportObjects
+        Implements IEnumerable
         Private ReadOnly objects As New Dictionary(Of String, TextObject)(StringComparer.OrdinalIgnoreCase)
         ''' <summary>The object of that name; asking for one creates it.</summary>
         Default Public ReadOnly Property Item(ByVal name As String) As TextObject
@@ -24,11 +25,9 @@ Namespace CrystalDecisions.CrystalReports.Engine
                 Return objects(name)
             End Get
         End Property
-        Public ReadOnly Property All As IEnumerable(Of TextObject)
-            Get
-                Return objects.Values
-            End Get
-        End Property
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return objects.Values.GetEnumerator
+        End Function
     End Class
 
     Public Class ReportDefinition
@@ -165,7 +164,7 @@ Namespace CrystalDecisions.Windows.Forms
             Dim title As New Label With {.AutoSize = True, .Font = New Font(Font.FontFamily, 12, FontStyle.Bold), .Text = rpt.SummaryInfo.ReportTitle}
             If title.Text = "" Then title.Text = rpt.GetType.Name
             body.Controls.Add(title)
-            For Each t As CrystalReports.Engine.TextObject In rpt.ReportDefinition.ReportObjects.All
+            For Each t As CrystalReports.Engine.TextObject In rpt.ReportDefinition.ReportObjects
                 body.Controls.Add(New Label With {.AutoSize = True, .Text = t.Text})
             Next
             If rpt.DataSet Is Nothing Then Exit Sub
