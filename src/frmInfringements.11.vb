@@ -122,19 +122,19 @@ Partial Public Class frmInfringements
     End Sub
 
     Private Sub lstVehicles_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstVehicles.ColumnClick
-        ' Order only alternates between None and Ascending, never Descending; a newly chosen
-        ' column starts at None.
+        ' Order alternates between Ascending and Descending; a newly chosen column starts at
+        ' Ascending.
         If e.Column = lvwColumnSorter.SortColumn Then
             ' Reverse the current sort direction for this column.
-            If (lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None) Then
+            If (lvwColumnSorter.Order <> System.Windows.Forms.SortOrder.Ascending) Then
                 lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Descending
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
         End If
 
         ' Perform the sort with these new sort options.

@@ -158,8 +158,8 @@ Partial Public Class frmInfringementsTDCS
     End Sub
 
     ''' <summary>
-    ''' Clicking the sorted column again flips between None and Ascending. A new column starts at
-    ''' None. lstVehicles uses the same sorter object, so a click on either list changes the column
+    ''' Clicking the sorted column again flips between Ascending and Descending. A new column
+    ''' starts at Ascending. lstVehicles uses the same sorter object, so a click on either list changes the column
     ''' and order for both.
     ''' </summary>
     Private Sub lstDrivers_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstDrivers.ColumnClick
@@ -167,15 +167,15 @@ Partial Public Class frmInfringementsTDCS
         ' Determine if the clicked column is already the column that is being sorted.
         If (e.Column = lvwColumnSorter.SortColumn) Then
             ' Toggle the current sort order for this column.
-            If (lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None) Then
+            If (lvwColumnSorter.Order <> System.Windows.Forms.SortOrder.Ascending) Then
                 lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Descending
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
         End If
         ' Perform the sort with these new sort options.
         Me.lstDrivers.Sort()
@@ -194,15 +194,15 @@ Partial Public Class frmInfringementsTDCS
         ' Determine if the clicked column is already the column that is being sorted.
         If (e.Column = lvwColumnSorter.SortColumn) Then
             ' Toggle the current sort order for this column.
-            If (lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None) Then
+            If (lvwColumnSorter.Order <> System.Windows.Forms.SortOrder.Ascending) Then
                 lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
             Else
-                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
+                lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Descending
             End If
         Else
             ' Set the column number that is to be sorted.
             lvwColumnSorter.SortColumn = e.Column
-            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.None
+            lvwColumnSorter.Order = System.Windows.Forms.SortOrder.Ascending
         End If
         ' Perform the sort with these new sort options.
         Me.lstVehicles.Sort()
