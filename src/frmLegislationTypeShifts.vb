@@ -144,7 +144,7 @@ Public Class frmLegislationTypeShifts
         Dim intStartActivity, intEndActivity As Integer
         Dim cmdDatabase As SqlClient.SqlCommand
         Dim drDatabase As SqlClient.SqlDataReader
-        Dim defautlItemChecked As Boolean
+        Dim defaultItemChecked As Boolean
 
         If GetSelectedListIndex(lstDrivers) = -1 Then
             Exit Sub
@@ -166,14 +166,14 @@ Public Class frmLegislationTypeShifts
             '##############################################
 
             For Each objShift In SelectedDriver.Shifts
-                strStartLocation = "" : strEndLocation = "" : defautlItemChecked = False
+                strStartLocation = "" : strEndLocation = "" : defaultItemChecked = False
 
                 ' Get the start and end locations of the shift by inspecting the activities.
                 If objShift.Charts.Count > 0 Then
                     ' The first chart supplies both the start location and the DTCO value shown in
                     ' the last column.
                     objChart = objShift.Charts(1)
-                    defautlItemChecked = objChart.DTCO
+                    defaultItemChecked = objChart.DTCO
 
                     ' The start location is used only if an activity matching the shift start is
                     ' found before any non-rest activity; otherwise it stays empty.
@@ -219,7 +219,7 @@ Public Class frmLegislationTypeShifts
                 objLstShift.SubItems.Add(objShift.EndDate.ToShortDateString & " " & GetTimeString(objShift.EndTime) & " @ " & strEndLocation)
                 objLstShift.SubItems.Add(strType)
 
-                If defautlItemChecked = True Then
+                If defaultItemChecked = True Then
                     objLstShift.SubItems.Add(Translate("oui", ""))
                 Else
                     objLstShift.SubItems.Add(Translate("Non", ""))

@@ -150,8 +150,8 @@ Public Class frmQuickEvaluation
             Dim driverID As Integer = splited(0)
             ' Any existing rows for this driver are removed first, so the driver ends up with a
             ' single company row.
-            Dim founfDrRows() As System.Data.DataRow = dsCom.Tables(1).Select("DRV_ID = " & driverID)
-            For Each erow As DataRow In founfDrRows
+            Dim foundDrRows() As System.Data.DataRow = dsCom.Tables(1).Select("DRV_ID = " & driverID)
+            For Each erow As DataRow In foundDrRows
                 dsCom.Tables(1).Rows.Remove(erow)
             Next
             Dim N As DataRow = dsCom.Tables(1).NewRow
@@ -165,8 +165,8 @@ Public Class frmQuickEvaluation
             Dim SPZ As String = splited(1)
             ' As for drivers, old rows for this registration are dropped before one new row is
             ' added.
-            Dim founfDrRows() As System.Data.DataRow = dsCom.Tables(2).Select("reg_number = '" & SPZ & "'")
-            For Each erow As DataRow In founfDrRows
+            Dim foundVehRows() As System.Data.DataRow = dsCom.Tables(2).Select("reg_number = '" & SPZ & "'")
+            For Each erow As DataRow In foundVehRows
                 dsCom.Tables(2).Rows.Remove(erow)
             Next
             Dim N As DataRow = dsCom.Tables(2).NewRow
