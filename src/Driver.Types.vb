@@ -120,9 +120,10 @@ Partial Public Class Driver
         IsTwoDriversRest = False
         If intActivity > 1 Then
             ' Walks backward past zero-length entries, so the nearest activity that actually
-            ' lasted decides whether the shift had a second driver.
+            ' lasted decides whether the shift had a second driver. One in no shift (ShiftNumber 0)
+            ' leaves it False, as in the functions above.
             For intIndex As Integer = intActivity - 1 To 1 Step -1
-                If tmpDriver.Activities.Item(intIndex).Duration > 0 Then IsTwoDriversRest = tmpDriver.Shifts(tmpDriver.Activities.Item(intIndex).ShiftNumber).TwoDrivers : Exit Function
+                If tmpDriver.Activities.Item(intIndex).Duration > 0 Then IsTwoDriversRest = tmpDriver.Activities.Item(intIndex).ShiftNumber > 0 AndAlso tmpDriver.Shifts(tmpDriver.Activities.Item(intIndex).ShiftNumber).TwoDrivers : Exit Function
             Next
         End If
     End Function

@@ -141,13 +141,15 @@ Public Class RulesTests
         Assert.Equal(Description, I.Description)
     End Sub
 
-    ' Day 1 from 06:00, the rest, day 2, then a long rest and day 3.
+    ' Day 1 from 06:00, the rest, day 2, then a long rest and day 3; a day 1 of a zero-length entry
+    ' leaves the rest before it, in no shift, the nearest activity that lasted.
     <Theory>
     <InlineData("2/15 1/240 6/45 1/240 2/180", 660, 0, 0)>
     <InlineData("2/15 1/240 6/45 1/240 2/180", 540, 0, 0)>
     <InlineData("2/15 1/240 6/45 1/240 2/180", 480, 240, 0)>
     <InlineData("2/15 1/240 6/180 1/240 2/45", 480, 60, 0)>
     <InlineData("2/15 1/240 6/45 1/240 6/45 1/240 2/135", 540, 0, 60)>
+    <InlineData("2/0", 660, 0, 0)>
     Public Sub DailyRestIs11HoursReduced9OrSplit3And9Within24Hours(ByVal Day1 As String, ByVal Rest As Integer, ByVal Missing As Integer, ByVal Late As Integer)
         Dim D As Driver = Evaluated(PlannedActivity.Days("2026-11-30 06:00 " & Day1, "+" & Rest & " 1/240 6/45 1/240", "+900 1/240"), MinDailyBreak, MaxDailyPeriod)
 
