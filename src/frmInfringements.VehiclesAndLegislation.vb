@@ -64,9 +64,9 @@ Partial Public Class frmInfringements
         End If
 
         For Each liDriver In lstDrivers.CheckedItems
-            ' The old link is finished before the new one is inserted; in the reverse order the
+            ' The open link is finished before the new one is inserted; in the reverse order the
             ' update would also stamp the new row with a finish date.
-            cmdDB = New SqlCommand("UPDATE DriversXHistory SET DFinishDate = getdate() WHERE DriversID = @DriversID", cnDB)
+            cmdDB = New SqlCommand("UPDATE DriversXHistory SET DFinishDate = getdate() WHERE DriversID = @DriversID AND DFinishDate IS NULL", cnDB)
             cmdDB.Parameters.AddWithValue("@DriversID", liDriver.Tag)
             cmdDB.ExecuteNonQuery()
             cmdDB = New SqlCommand("INSERT INTO DriversXHistory (DriversID, HistoryID) VALUES (@DriversID, @HistoryID)", cnDB)
@@ -76,7 +76,7 @@ Partial Public Class frmInfringements
         Next
 
         For Each liVehicle In lstVehicles.CheckedItems
-            cmdDB = New SqlCommand("UPDATE VehiclesXHistory SET VFinishDate = getdate() WHERE VehiclesID = @VehiclesID", cnDB)
+            cmdDB = New SqlCommand("UPDATE VehiclesXHistory SET VFinishDate = getdate() WHERE VehiclesID = @VehiclesID AND VFinishDate IS NULL", cnDB)
             cmdDB.Parameters.AddWithValue("@VehiclesID", liVehicle.Tag)
             cmdDB.ExecuteNonQuery()
             cmdDB = New SqlCommand("INSERT INTO VehiclesXHistory (VehiclesID, HistoryID) VALUES (@VehiclesID, @HistoryID)", cnDB)
