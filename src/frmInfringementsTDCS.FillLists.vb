@@ -71,12 +71,13 @@ Partial Public Class frmInfringementsTDCS
                     cmd = modInfringements.GetCommand("SELECT DISTINCT Driver.DriverID, Driver.Forename, Driver.Surname, Driver.StartTime, Driver.KeyNo" & _
                                                                 " FROM Driver WHERE 1<>1", modInfringements.cnDB)
                 Else
-                    cmd = modInfringements.GetCommand("SELECT DISTINCT Driver.DriverID, Driver.Forename, Driver.Surname, Driver_Activity.StartTime, Driver.KeyNo" & _
+                    cmd = modInfringements.GetCommand("SELECT Driver.DriverID, Driver.Forename, Driver.Surname, MIN(Driver_Activity.StartTime) AS CardValidFrom, MAX(Driver_Activity.StartTime) AS CardX, Driver.KeyNo" & _
                                 " FROM Driver" & _
                                 " INNER JOIN Driver_Activity ON Driver.DriverID=Driver_Activity.DriverID" & _
                                 " INNER JOIN Infringements ON Driver.DriverID=Infringements.DriverID" & _
                                 " INNER JOIN Incident ON Incident.IncidentID=Infringements.IncidentID" & _
                                 " WHERE Incident.SiteID IN (" & strSites2 & ") AND Incident.IncidentID IS NOT NULL" & _
+                                " GROUP BY Driver.DriverID, Driver.Forename, Driver.Surname, Driver.KeyNo" & _
                                 " ORDER BY Driver.Surname, Driver.Forename", modInfringements.cnDB)
                 End If
             End If
@@ -246,12 +247,13 @@ Partial Public Class frmInfringementsTDCS
                 Else
                     ' Controllers see vehicles whose activity points at an incident with
                     ' infringements at a ticked site.
-                    cmd = modInfringements.GetCommand("SELECT DISTINCT Vehicle.VehicleID, Vehicle.RegNumber AS Vehicle, Vehicle_Activity.StartTime, Vehicle.KeyNo" & _
+                    cmd = modInfringements.GetCommand("SELECT Vehicle.VehicleID, Vehicle.RegNumber AS Vehicle, MIN(Vehicle_Activity.StartTime) AS CardValidFrom, MAX(Vehicle_Activity.StartTime) AS CardX, MAX(Vehicle_Activity.CurrentSiteID) AS CurrentSiteID, Vehicle.KeyNo" & _
                                                       " FROM Vehicle" & _
                                                       " INNER JOIN Vehicle_Activity ON Vehicle.VehicleID=Vehicle_Activity.VehicleID" & _
                                                       " INNER JOIN Incident ON Vehicle_Activity.CurrentIncidentID=Incident.IncidentID" & _
                                                       " INNER JOIN Infringements ON Incident.IncidentID=Infringements.IncidentID" & _
                                                       " WHERE Incident.SiteID IN (" & strSites2 & ") AND Incident.IncidentID IS NOT NULL" & _
+                                                      " GROUP BY Vehicle.VehicleID, Vehicle.RegNumber, Vehicle.KeyNo" & _
                                                       " Order BY Vehicle.RegNumber", modInfringements.cnDB)
                 End If
             End If

@@ -37,7 +37,8 @@ Public Class WizardTests
 
     ' Site 901 with five drivers and a vehicle; site 902 only with a driver whose status
     ' (MeasurementD: driver_statusID = 1) keeps the site out of the list. Driver 901 ("Wa") works
-    ' two days ago (twice), the others in March 2020.
+    ' two days ago (twice), the others in March 2020. An incident at site 901 holds infringements of
+    ' driver 902 (twice) and points at the vehicle's activities.
     Private Shared Sub AddRows()
         Exec("INSERT INTO Sites (SiteId, SiteName) VALUES (901, 'Wizard site'), (902, 'Wizard site off')")
         Exec("INSERT INTO Drivers (SiteId, driverID, driver_statusID) VALUES (902, 906, 0)")
@@ -50,6 +51,9 @@ Public Class WizardTests
         Exec("INSERT INTO Vehicle (VehicleID, RegNumber) VALUES (901, 'WZ-901')")
         Exec("INSERT INTO Vehicles (SiteId, registrationNumber) VALUES (901, 'WZ-901')")
         Exec("INSERT INTO Vehicle_Activity (VehicleID, SiteID, CurrentSiteID, StartTime, Duration, Activity) VALUES (901, 901, 901, @p0, 60, '1'), (901, 901, 901, @p1, 60, '1')", Today.AddDays(-2), Today.AddDays(-1))
+        Exec("INSERT INTO Incident (SiteID) VALUES (901)")
+        Exec("INSERT INTO Infringements (DriverID, IncidentID) SELECT 902, MAX(IncidentID) FROM Incident UNION ALL SELECT 902, MAX(IncidentID) FROM Incident")
+        Exec("UPDATE Vehicle_Activity SET CurrentIncidentID = (SELECT MAX(IncidentID) FROM Incident) WHERE VehicleID = 901")
         blnRows = True
     End Sub
 
@@ -113,6 +117,23 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Public Sub ControllersSeeTheDriversAndVehiclesWithInfringementsAtTheSite()
+        Dim frm As frmInfringementsTDCS = OpenWizard()
+        Controller = True
+        Try
+            CheckSite(frm)
+        Finally
+            Controller = False
+        End Try
+        Assert.Equal({"Test Wb"}, frm.lstDrivers.Items.Cast(Of ListViewItem).Select(Function(lvi) lvi.Text))
+        Assert.Equal(New Date(2020, 3, 10).ToShortDateString, frm.lstDrivers.Items(0).SubItems(2).Text)
+        Assert.Equal({"WZ-901"}, frm.lstVehicles.Items.Cast(Of ListViewItem).Select(Function(lvi) lvi.Text))
+        Assert.Equal("901 : 901", frm.lstVehicles.Items(0).Tag)
+        Assert.Equal(Today.AddDays(-1).ToShortDateString, frm.lstVehicles.Items(0).SubItems(3).Text)
+        frm.Close()
+    End Sub
+
+    <Fact>
     Public Sub GetSelectedDateFollowsThePeriodOption()
         Using frm As New frmInfringementsTDCS
             Dim datFrom, datTo As Date
@@ -130,6 +151,10 @@ Public Class WizardTests
             frm.udPeriodLastDays.Value = 7
             frm.GetSelectedDate(datFrom, datTo)
             Assert.Equal({Today.AddDays(-7), Today}, {datFrom, datTo})
+            ' The vehicles' period type, changed by keyboard too, sets the drivers' one.
+            frm.cmbPeriodTypeVehicles.SelectedIndex = 1
+            Assert.Equal(1, frm.cmbPeriodType.SelectedIndex)
+            Assert.True(frm.optPeriodMonth.Checked)
         End Using
     End Sub
 
