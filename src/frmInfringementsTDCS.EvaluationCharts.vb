@@ -163,6 +163,8 @@ Partial Public Class frmInfringementsTDCS
     End Sub
 
     Private Sub cmbPeriodTypeVehicles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPeriodTypeVehicles.SelectedIndexChanged
+        ' The driver combo follows every change, by keyboard or wheel too, not only the clicks.
+        cmbPeriodType.SelectedIndex = cmbPeriodTypeVehicles.SelectedIndex
         ' The individual and last-days controls are enabled only while the driver-side period type
         ' is at index 0.
         optPeriodIndividualVehicles.Enabled = cmbPeriodType.SelectedIndex = 0
