@@ -49,7 +49,7 @@ Module modInfringements
             ' Values are stored as strings on this path.
             MyComputerRegistry.SetValue(KeyName, ValueName, CType(Value, String))
         Else
-            My.Computer.Registry.SetValue(KeyName, ValueName, Value)
+            My.Computer.Registry.SetValue("HKEY_LOCAL_MACHINE\" & KeyName, ValueName, Value)
         End If
 
     End Sub
@@ -61,7 +61,7 @@ Module modInfringements
             End If
             Result = MyComputerRegistry.GetValue(KeyName, ValueName, CType(DefaultValue, String))
         Else
-            Result = My.Computer.Registry.GetValue(KeyName, ValueName, DefaultValue)
+            Result = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\" & KeyName, ValueName, DefaultValue)
         End If
         ' A missing key comes back from the registry as Nothing, so the caller's default is used.
         If IsNothing(Result) Then

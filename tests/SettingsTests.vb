@@ -56,4 +56,16 @@ Public Class SettingsTests
         Assert.Equal(Activity.ActivityType.Unknown, col(1).Type)
         Assert.Equal(Activity.ActivityType.Rest, col(2).Type)
     End Sub
+
+    ' The other editions keep the machine's settings under the same hive as TDCS.
+    <Fact>
+    Public Sub OtherEditionsSaveAndReadTheMachineSettings()
+        DataSource = DataSourceType.TISOffice
+        Try
+            SaveSettingAllUsers("Software\Infringements\Settings", "SitesTISOffice", False)
+            Assert.False(CBool(GetSettingAllUsers("Software\Infringements\Settings", "SitesTISOffice", True)))
+        Finally
+            DataSource = DataSourceType.TDCS
+        End Try
+    End Sub
 End Class
