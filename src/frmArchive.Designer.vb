@@ -144,7 +144,7 @@ Partial Class frmArchive
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lstArchive.CheckBoxes = True
-        Me.lstArchive.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader4, Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
+        Me.lstArchive.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader4, Me.ColumnHeader3, Me.ColumnHeader2})
         Me.lstArchive.FullRowSelect = True
         Me.lstArchive.GridLines = True
         Me.lstArchive.Location = New System.Drawing.Point(7, 41)
