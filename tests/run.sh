@@ -15,14 +15,16 @@ server=$!
 trap 'kill $server 2>/dev/null; rm -rf "$work"' EXIT
 sleep 2
 
-status=0
 # The runner goes beside the tests, so that Application.StartupPath is the program's folder. The
 # tests run in the runner's own domain: unloading a test domain sometimes hangs Mono's timer thread.
+# The results decide, not the runner's exit code: at exit Mono sometimes aborts its timer thread
+# mid-sort, which fails the runner after every test has finished and passed.
 cp "$runner"/xunit.* tests/bin/Debug/net48/
-xvfb-run -a mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Infringements.Tests.dll -parallel none -noshadow -noappdomain -xml "$work/results.xml" || status=$?
+xvfb-run -a mono tests/bin/Debug/net48/xunit.console.exe tests/bin/Debug/net48/Infringements.Tests.dll -parallel none -noshadow -noappdomain -xml "$work/results.xml" || true
 python3 - "$work/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find('assembly')
-print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {int(a.get('skipped'))} skipped")
+passed, failed = int(a.get('passed')), int(a.get('failed')) + int(a.get('errors', 0))
+print(f"{passed} passed, {failed} failed, {int(a.get('skipped'))} skipped")
+sys.exit(1 if failed or not passed else 0)
 PY
-exit $status
